@@ -21,7 +21,6 @@ Partial Friend Class frmTerminal
     Public WithEvents mnuMBMemory As System.Windows.Forms.MenuItem
     Public WithEvents mnuHelpTopics As System.Windows.Forms.MenuItem
     Protected WithEvents sbrStatus As System.Windows.Forms.StatusBar
-    Public Shared Property DefInstance As frmTerminal
 
 #End Region
 

@@ -41,6 +41,39 @@ Module Module1
 	End Structure
 
 	Public Const resMenuTools As UInteger = 314
+	Public Const ETX As Short = 3 'end of text, the mimic probe
+	Public Const EM_GETRECT As Integer = &HB2
+
+	'device languages; comRout shows string 199 + the value
+	Public Enum Languages
+		U_S_ = 1
+		U_K
+		English_Canada
+		English_Australia
+		French_Toolkit
+		French_Canada
+		French_Canada_Toolkit
+		Belgium
+		Spanish
+		German
+		Norwegian
+		Swedish
+		Dutch
+		Danish
+		Italian
+		Japanese
+		Taiwan
+		Korea
+		China
+		Hong_Kong
+		Portugal
+		Brazil
+		Israel
+		Arabic
+		Thai
+		Turkish
+	End Enum
+
 
 	Public Const ROMLEN As Long = 1048576 'size of the ROM
 	Public Const VK_NUMLOCK As Short = &H90s

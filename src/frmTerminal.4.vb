@@ -40,7 +40,7 @@ Partial Friend Class frmTerminal
         Dim LanguageFound As Boolean = False
         Dim LanguageDir As String
         For Each LanguageDir In Directories
-            Dim pos As Integer = LanguageDir.LastIndexOf("\")
+            Dim pos As Integer = LanguageDir.LastIndexOfAny(New Char() {"\"c, "/"c})
             LanguageDir = LanguageDir.Substring(pos + 1)
             MenuItem = New MenuItem(LanguageDir, AddressOf LanguageClick)
             MenuItem.Text = LanguageDir

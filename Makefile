@@ -1,0 +1,30 @@
+# Builds the program, the stand-ins in stubs/ and the tests; `make test` runs the tests under Mono.
+OUT := src/bin/Debug
+TESTOUT := tests/bin/Debug
+NATIVE := libLoadResources.so libuser32.so
+PACKAGES := $(or $(NUGET_PACKAGES),$(HOME)/.nuget/packages)
+RUNNER := $(PACKAGES)/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
+export MONO_IOMAP := all
+
+all: build
+
+build:
+	dotnet build src/WelriNex.vbproj
+	dotnet build tests/WelriNex.Tests.vbproj
+	$(MAKE) native
+
+native: $(addprefix stubs/native/bin/,$(NATIVE))
+	for d in $(OUT) $(TESTOUT); do cp stubs/native/bin/*.so $$d/; done
+
+stubs/native/bin/lib%.so: stubs/native/%.c
+	mkdir -p stubs/native/bin
+	gcc -shared -fPIC -O2 -o $@ $< -ldl
+
+test: build
+	rm -rf /tmp/welrinex-test-home && mkdir -p /tmp/welrinex-test-home
+	cd $(TESTOUT) && HOME=/tmp/welrinex-test-home PATH=$(CURDIR)/stubs:$$PATH mono $(RUNNER) WelriNex.Tests.dll -noappdomain -parallel none
+
+run: build
+	cd $(OUT) && PATH=$(CURDIR)/stubs:$$PATH mono WelriNex.exe
+
+.PHONY: all build native test run
