@@ -22,7 +22,10 @@ stubs/native/bin/lib%.so: stubs/native/%.c
 
 test: build
 	rm -rf /tmp/welrinex-test-home && mkdir -p /tmp/welrinex-test-home
-	cd $(TESTOUT) && HOME=/tmp/welrinex-test-home PATH=$(CURDIR)/stubs:$$PATH mono $(RUNNER) WelriNex.Tests.dll -noappdomain -parallel none
+	cd $(TESTOUT) && HOME=/tmp/welrinex-test-home PATH=$(CURDIR)/stubs:$$PATH \
+	  mono $(RUNNER) WelriNex.Tests.dll -noappdomain -parallel none -xml results.xml; status=$$?; \
+	  sed -n 's/.*<assembly .* passed="\([0-9]*\)" failed="\([0-9]*\)" skipped="\([0-9]*\)".*/xunit: \1 passed, \2 failed, \3 skipped/p' results.xml; \
+	  exit $$status
 
 run: build
 	cd $(OUT) && PATH=$(CURDIR)/stubs:$$PATH mono WelriNex.exe

@@ -11,9 +11,10 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
         Private dpi As Double
 
-        ''' <summary>The program's folder, with no trailing separator.</summary>
+        ''' <summary>The program's folder (where the calling assembly lies), with no trailing separator.</summary>
+        <MethodImpl(MethodImplOptions.NoInlining)>
         Public Function GetPath() As String
-            Return AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar, "\"c)
+            Return IO.Path.GetDirectoryName(Assembly.GetCallingAssembly().Location)
         End Function
 
         ''' <summary>The caller's ProjectResources string "str" &amp; ID; throws where there is none.</summary>
