@@ -47,7 +47,7 @@ Partial Friend Class frmTerminal
         Do
             OpenLog.FileName = vbNullString
             If OpenLog.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
-            Temp = UCase(OpenLog.FileName)
+            Temp = OpenLog.FileName
             ' Dir returns an empty string for a missing file, so the dialog reopens until an
             ' existing file is picked or it is cancelled.
             ret = Len(Dir(Temp))
@@ -65,12 +65,12 @@ Partial Friend Class frmTerminal
         Dim eoy As Boolean
         Dim ch As String
 
-        ' Walks back to the last backslash so FileDir keeps the folder without its trailing
+        ' Walks back to the last separator so FileDir keeps the folder without its trailing
         ' separator. Example: "C:\DOCS\A.TXT" gives pos = 8 and FileDir = "C:\DOCS".
         pos = Len(Temp)
         Do While (pos > 0)
             ch = Mid(Temp, pos, 1)
-            If ch = "\" Then
+            If ch = "\" Or ch = "/" Then
                 Exit Do
             End If
             pos = pos - 1

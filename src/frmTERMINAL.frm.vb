@@ -255,10 +255,7 @@ NextPort:
         Else
             'Change the Form Menu Drives the Mimic Mode
             Me.Text = LoadString(140)
-            ' Assumes PortName holds a number from 0 to 9; adding 48 turns it into the matching
-            ' digit character, so 1 + 48 = 49 gives "1" and " - Com1". Larger values would not
-            ' give a digit.
-            Dim PName As String = " - Com" + Chr(AxMSCom.PortName + 48)
+            Dim PName As String = " - " + AxMSCom.PortName
             Settings.Text = AxMSCom.Settings + PName
             Settings.ToolTipText = LoadString(102)
             Text1.Enabled = True

@@ -158,6 +158,7 @@ Partial Friend Class frmTerminal
         '
         'OpenLog
         '
+        Me.OpenLog.CheckFileExists = False
         Me.OpenLog.Title = "OpenLog"
         '
         'imlToolbarIcons

@@ -10,8 +10,8 @@ Partial Friend Class frmTerminal
 		Dim ReturnValue As Integer
 		Dim r As RECT
 
-		' Errors do not stop the load; Err keeps the last one raised, so the checks further down
-		' also see earlier failures, not only the port settings.
+		' Errors do not stop the load. Err is cleared before the port settings are applied, so the
+		' checks further down see their own failures, not those of the font or drive calls.
 		On Error Resume Next
 
 		ShowData_1 = New frmTerminal.ShowDataDelegate(AddressOf ShowData)
@@ -113,6 +113,7 @@ Partial Friend Class frmTerminal
         init_mb()
 
 
+        Err.Clear()
         DataStr = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\MB-Comm\SerialPort", "Settings", "")
         If DataStr <> "" Then
             With AxMSCom

@@ -124,11 +124,11 @@ Partial Friend Class frmTerminal
 
             'remember the dir
             pathend = Len(Temp)
-            ' Finds the last "\" so FileDir keeps the folder without the trailing backslash. For
+            ' Finds the last "\" or "/" so FileDir keeps the folder without the trailing backslash. For
             ' example, "C:\data\f.txt" gives "C:\data".
             Do While pathend > 0
                 temp2 = Mid(Temp, pathend, 1)
-                If temp2 = "\" Then Exit Do
+                If temp2 = "\" Or temp2 = "/" Then Exit Do
                 pathend = pathend - 1
             Loop
             FileDir = VB.Left(Temp, pathend - 1)
@@ -313,7 +313,7 @@ Partial Friend Class frmTerminal
         pathend = Len(Temp)
         Do While pathend > 0
             temp2 = Mid(Temp, pathend, 1)
-            If temp2 = "\" Then Exit Do
+            If temp2 = "\" Or temp2 = "/" Then Exit Do
             pathend = pathend - 1
         Loop
         FileDir = VB.Left(Temp, pathend - 1)

@@ -136,8 +136,8 @@ GETFILE:
             End If
 
             ' The name is upper-cased, so the name later placed in the vch command is upper case
-            ' too.
-            Temp = UCase(OpenLog.FileName)
+            ' too; the path itself keeps its case for the file system.
+            Temp = OpenLog.FileName
 
             ' Dir returns an empty string for a missing file, so ret is 0. An invalid path shows
             ' up in Err instead.
@@ -151,17 +151,17 @@ GETFILE:
                 Exit Sub
             End If
 
-            SendFileName = Temp
+            SendFileName = UCase(Temp)
 
             'fix file name
             Dim length, pos As Integer
-            ' Scans back to the last backslash. For "C:\DIR\A.HEX", length 12, the backslash is at
+            ' Scans back to the last backslash or slash. For "C:\DIR\A.HEX", length 12, the backslash is at
             ' 7: pos = 12 - 7 = 5, SendFileName = "A.HEX" and FileDir = "C:\DIR".
             length = Len(SendFileName)
             pos = length
             Do While length > 0
                 PartS = Mid(SendFileName, length, 1)
-                If PartS = Chr(92) Then
+                If PartS = Chr(92) Or PartS = "/" Then
                     pos = pos - length
                     Exit Do
                 Else

@@ -44,7 +44,7 @@ Public Class StartTests
                            CloseProgram(form)
                        End Try
                        ' The next start reads the stored choice.
-                       form = StartProgram()
+                       form = StartProgram(False)
                        Try
                            Assert.Equal("&Datei", form.mnuFile.Text)
                        Finally
@@ -52,7 +52,6 @@ Public Class StartTests
                        End Try
                    End Sub)
         Finally
-            Registry.SetValue("HKEY_CURRENT_USER\Software\MB-Comm", "InterfaceLanguage", 1033)
             Directory.Delete(folder, True)
         End Try
     End Sub
@@ -80,7 +79,6 @@ Public Class StartTests
         Dim ini As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "WelriNex", "WelriNex.ini")
         UI.Run(Sub()
                    Dim form As frmTerminal = StartProgram()
-                   If File.Exists(ini) Then File.Delete(ini)
                    form.AxMSCom.PortName = "/dev/ttyS7"
                    form.mnuFileExit.PerformClick()
                    Assert.True(form.IsDisposed)

@@ -45,7 +45,13 @@ Friend Module UI
     ''' The main window, made and shown as Main makes it: the first form made becomes the default
     ''' instance in its constructor, which here is told so as the entry point tells it there.
     ''' </summary>
-    Function StartProgram() As frmTerminal
+    Function StartProgram(Optional ByVal freshSettings As Boolean = True) As frmTerminal
+        If freshSettings Then
+            ' Each test starts from a first start: no WelriNex.ini, nothing in the registry.
+            Dim ini As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "WelriNex", "WelriNex.ini")
+            If File.Exists(ini) Then File.Delete(ini)
+            Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\MB-Comm", False)
+        End If
         Dim starting As FieldInfo = GetType(frmTerminal).GetField("m_InitializingDefInstance", BindingFlags.Static Or BindingFlags.NonPublic)
         Dim form As frmTerminal
         frmTerminal.DefInstance = Nothing
@@ -60,8 +66,11 @@ Friend Module UI
         Return form
     End Function
 
+    ''' <summary>Closes the main window, answering No where it offers to save the screen.</summary>
     Sub CloseProgram(ByVal form As frmTerminal)
+        Dim answers As Answers = Answer(Message("No"))
         If Not form.IsDisposed Then form.Close()
+        answers.Done()
         Application.DoEvents()
     End Sub
 

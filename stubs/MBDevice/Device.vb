@@ -1,0 +1,283 @@
+' Plain stand-in for the MB braille embosser and writer, which cannot be had here. It sits on the far
+' end of a pseudo-terminal pair (made with socat) and answers the program the way the program's own
+' parsers expect, from state that it keeps: the code character, version and option, language,
+' embosser, echo and network switches, margins, and the files in its memory (a folder). Embossed
+' text is appended to a paper file. Lines typed into its standard input are sent to the program as
+' text typed on the device. What it receives and does is logged on standard output.
+'
+'   mono MBDevice.exe MEMORY-FOLDER [-line PATH] [-paper FILE] [-code N] [-version TEXT]
+'                     [-language N] [-old]
+'
+' -line is the path that the program opens (default /tmp/mb-host); -code is the code character that
+' answers "pc <port> on" (default 1; 0, 17 or 26 ask for double braces); -version is the "ver"
+' answer, the version followed by the option digit (default 8.051); -old answers the old protocol.
+Module Device
+
+    Private Const Capacity As Integer = 100000
+    Private Memory As String
+    Private Paper As String
+    Private Line As String = "/tmp/mb-host"
+    Private Code As Integer = 1
+    Private Version As String = "8.051"
+    Private Language As Integer = 1
+    Private OldProtocol As Boolean
+    Private Embosser, EchoOn, Network, PcOn As Boolean
+    Private RightMargin As Integer = 40, LeftMargin As Integer = 0, Pitch As Integer = 20
+    Private FormLength As Integer = 11, PageNumber As Integer = 1, Lines As Integer = 25, Top As Integer = 0, Grade As Integer = 2
+    Private Output As Stream
+    Private ReadOnly Writing As New Object
+    Private Cancel As Boolean
+    Private Storing As String
+    Private Stored As MemoryStream
+    Private Command As StringBuilder
+    Private Braces As Integer
+
+    Sub Main(ByVal args() As String)
+        Dim i As Integer = 0
+        Do While i < args.Length
+            Select Case args(i)
+                Case "-line" : i += 1 : Line = args(i)
+                Case "-paper" : i += 1 : Paper = args(i)
+                Case "-code" : i += 1 : Code = CInt(args(i))
+                Case "-version" : i += 1 : Version = args(i)
+                Case "-language" : i += 1 : Language = CInt(args(i))
+                Case "-old" : OldProtocol = True
+                Case Else : Memory = Path.GetFullPath(args(i))
+            End Select
+            i += 1
+        Loop
+        If Memory Is Nothing Then
+            Console.Error.WriteLine("usage: MBDevice.exe MEMORY-FOLDER [-line PATH] [-paper FILE] [-code N] [-version TEXT] [-language N] [-old]")
+            Environment.Exit(2)
+        End If
+        Directory.CreateDirectory(Memory)
+        If Paper Is Nothing Then Paper = Path.Combine(Path.GetDirectoryName(Memory), "paper.txt")
+
+        Dim socat As Process = Process.Start(New ProcessStartInfo("socat", String.Format("pty,link={0},raw,echo=0 pty,link={0}.device,raw,echo=0", Line)) With {.UseShellExecute = False})
+        Try
+            Do Until File.Exists(Line) And File.Exists(Line & ".device")
+                Thread.Sleep(50)
+            Loop
+            Output = New FileStream(Line & ".device", FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
+            Dim input As New FileStream(Line & ".device", FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1)
+            Log("line: " & Line)
+            Log("memory: " & Memory)
+            Log("paper: " & Paper)
+            Dim reader As New Thread(Sub() Listen(input))
+            reader.IsBackground = True
+            reader.Start()
+            Do
+                Dim typed As String = Console.ReadLine()
+                If typed Is Nothing Then Exit Do
+                Log("typed: " & typed)
+                Send(typed & vbCr)
+            Loop
+        Finally
+            If Not socat.HasExited Then socat.Kill()
+        End Try
+    End Sub
+
+    Private Sub Log(ByVal text As String)
+        SyncLock Writing
+            Console.WriteLine(text)
+            Console.Out.Flush()
+        End SyncLock
+    End Sub
+
+    Private Sub Send(ByVal text As String)
+        Dim bytes() As Byte = Encoding.GetEncoding(28591).GetBytes(text)
+        SyncLock Writing
+            Output.Write(bytes, 0, bytes.Length)
+            Output.Flush()
+        End SyncLock
+    End Sub
+
+    Private Sub Listen(ByVal input As Stream)
+        Dim buffer(4095) As Byte
+        Do
+            Dim count As Integer
+            Try
+                count = input.Read(buffer, 0, buffer.Length)
+            Catch ex As IOException
+                Return ' the line is gone: the stand-in is stopping
+            End Try
+            If count <= 0 Then
+                Thread.Sleep(20)
+                Continue Do
+            End If
+            For i As Integer = 0 To count - 1
+                Take(buffer(i))
+            Next
+            If Storing Is Nothing Then FlushPaper()
+        Loop
+    End Sub
+
+    Private PaperText As New StringBuilder
+
+    ''' <summary>One byte from the program: a brace opens or closes a command, anything else is data.</summary>
+    Private Sub Take(ByVal b As Byte)
+        Dim c As Char = ChrW(b)
+        If Command Is Nothing Then
+            If c = "{"c Then
+                Command = New StringBuilder
+            ElseIf c = "}"c And Braces > 0 Then
+                Braces -= 1 ' the second brace of a double-brace command
+            Else
+                Data(c)
+            End If
+        ElseIf c = "{"c And Command.Length = 0 Then
+            Braces = 1
+        ElseIf c = "}"c Then
+            Dim text As String = Command.ToString()
+            Command = Nothing
+            Log("command: " & text)
+            Thread.Sleep(200)
+            Execute(text)
+        Else
+            Command.Append(c)
+        End If
+    End Sub
+
+    Private Sub Data(ByVal c As Char)
+        If c = ChrW(3) Then Return ' the mimic probe
+        If Stored IsNot Nothing Then
+            Stored.WriteByte(CByte(AscW(c)))
+            Return
+        End If
+        If Embosser Then PaperText.Append(c)
+        If EchoOn Then Send(c)
+    End Sub
+
+    Private Sub FlushPaper()
+        If PaperText.Length = 0 Then Return
+        File.AppendAllText(Paper, PaperText.ToString(), Encoding.GetEncoding(28591))
+        Log("embossed: " & PaperText.Length & " bytes")
+        PaperText.Clear()
+    End Sub
+
+    Private Sub Execute(ByVal text As String)
+        Dim words() As String = text.Trim().Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+        If words.Length = 0 Then Return
+        Dim verb As String = words(0).ToLowerInvariant()
+        Dim last As String = words(words.Length - 1).ToLowerInvariant()
+        Select Case verb
+            Case "pc"
+                If words.Length = 3 And last = "on" Then
+                    PcOn = True
+                    If Not OldProtocol Then Send("{PC" & ChrW(Code) & "}")
+                ElseIf last = "off" Then
+                    PcOn = False
+                    EchoOn = False
+                End If
+            Case "pcr"
+                If Not OldProtocol Then Send(Report())
+            Case "ver"
+                If OldProtocol Then
+                    Send(If(Version.EndsWith("0"), "STANDARD", "OPTION 2") & " VERSION " & Version.Substring(0, Version.Length - 1) & vbCrLf & LanguageName() & vbCrLf)
+                Else
+                    Send(Version)
+                End If
+            Case "reportc"
+                If OldProtocol Then Send(OldReport())
+            Case "em"
+                Embosser = last = "on"
+                Log("embosser: " & If(Embosser, "on", "off"))
+            Case "nw"
+                Network = last = "on"
+            Case "s1", "s2", "usb", "cs", "ss"
+                EchoOn = last = "on"
+                Log("echo: " & If(EchoOn, "on", "off"))
+            Case "chat"
+                EchoOn = Not EchoOn
+                Log("echo: " & If(EchoOn, "on", "off"))
+            Case "dir"
+                Dim listing As New StringBuilder
+                For Each f As String In Directory.GetFiles(Memory).OrderBy(Function(n) n)
+                    listing.Append(Path.GetFileName(f).ToUpperInvariant() & " #" & BrailleDigits(CInt(New FileInfo(f).Length \ 1000 + 1)) & vbCrLf)
+                Next
+                Send(listing.ToString())
+            Case "free"
+                Send("MEMORY FREE #" & BrailleDigits(FreeBytes()))
+            Case "pr"
+                If words.Length > 1 Then
+                    Dim name As String = Path.Combine(Memory, Path.GetFileName(words(1)))
+                    Dim found As String = Directory.GetFiles(Memory).FirstOrDefault(Function(f) String.Equals(f, name, StringComparison.OrdinalIgnoreCase))
+                    Cancel = False
+                    Dim sender As New Thread(Sub() SendFile(found))
+                    sender.IsBackground = True
+                    sender.Start()
+                End If
+            Case "a"
+                Cancel = True
+            Case "begin"
+                If words.Length > 1 Then
+                    Storing = Path.GetFileName(words(1))
+                    Stored = New MemoryStream
+                End If
+            Case "end"
+                If Stored IsNot Nothing Then
+                    File.WriteAllBytes(Path.Combine(Memory, Storing), Stored.ToArray())
+                    Log("stored: " & Storing & " " & Stored.Length & " bytes")
+                    Stored = Nothing
+                    Storing = Nothing
+                Else
+                    FlushPaper()
+                    Log("end of text")
+                End If
+            Case "sbd"
+                Send("OK")
+        End Select
+    End Sub
+
+    Private Sub SendFile(ByVal found As String)
+        If found IsNot Nothing Then
+            For Each b As Byte In File.ReadAllBytes(found)
+                If Cancel Then
+                    Log("cancelled")
+                    Return
+                End If
+                Send(ChrW(b))
+            Next
+            Log("sent: " & Path.GetFileName(found))
+        End If
+        Send("{PC" & ChrW(&HFD) & "}")
+    End Sub
+
+    Private Function FreeBytes() As Integer
+        Return Capacity - CInt(Directory.GetFiles(Memory).Sum(Function(f) New FileInfo(f).Length))
+    End Function
+
+    ''' <summary>Braille digits: A to I are 1 to 9, J is 0.</summary>
+    Private Function BrailleDigits(ByVal value As Integer) As String
+        Return New String(value.ToString().Select(Function(d) If(d = "0"c, "J"c, ChrW(AscW(d) - AscW("1"c) + AscW("A"c)))).ToArray())
+    End Function
+
+    ''' <summary>The new protocol's report: one line of fields in the order NVersionRout1 reads them.</summary>
+    Private Function Report() As String
+        Dim fields As New List(Of Integer) From {Code, RightMargin, LeftMargin, Pitch \ 5, FormLength, PageNumber, Lines, Top, Language}
+        For channel As Integer = 0 To 3
+            fields.AddRange({If(channel = 3, If(Embosser, 1, 0), If(channel = 0 And PcOn, 1, 0)), 0, 0})
+        Next
+        fields.AddRange({Grade + 1, Language + 1, 1, 1, 0})
+        Return String.Join(", ", fields)
+    End Function
+
+    Private Function LanguageName() As String
+        Return If(Language = 4, "FRANCAIS", If(Language = 6, "ITALIANO", "ENGLISH"))
+    End Function
+
+    ''' <summary>The old protocol's report, in the words RepAllCmd's old branch looks for.</summary>
+    Private Function OldReport() As String
+        Return "CODE NABCC" & vbCrLf & _
+            "RIGHT MARGIN #" & BrailleDigits(RightMargin) & vbCrLf & _
+            "LEFT MARGIN #" & BrailleDigits(LeftMargin) & vbCrLf & _
+            "CHAR PITCH #" & BrailleDigits(Pitch) & vbCrLf & _
+            "FORM LENGTH #" & BrailleDigits(FormLength) & vbCrLf & _
+            "PAGE #" & BrailleDigits(PageNumber) & vbCrLf & _
+            "LINE #" & BrailleDigits(Lines) & vbCrLf & _
+            "ROUTING " & If(Embosser, "ON", "OFF") & vbCrLf & _
+            "GRADE #" & BrailleDigits(Grade) & vbCrLf & _
+            "LANGUAGE " & LanguageName() & vbCrLf
+    End Function
+
+End Module
