@@ -53,6 +53,9 @@ Module Device
         Directory.CreateDirectory(Memory)
         If Paper Is Nothing Then Paper = Path.Combine(Path.GetDirectoryName(Memory), "paper.txt")
 
+        ' Links left by an earlier run that was stopped would point at no terminal.
+        File.Delete(Line)
+        File.Delete(Line & ".device")
         Dim socat As Process = Process.Start(New ProcessStartInfo("socat", String.Format("pty,link={0},raw,echo=0 pty,link={0}.device,raw,echo=0", Line)) With {.UseShellExecute = False})
         Try
             Do Until File.Exists(Line) And File.Exists(Line & ".device")
@@ -74,6 +77,8 @@ Module Device
             Loop
         Finally
             If Not socat.HasExited Then socat.Kill()
+            File.Delete(Line)
+            File.Delete(Line & ".device")
         End Try
     End Sub
 
