@@ -107,6 +107,9 @@ Friend Module UI
                 tick.Stop()
                 Return
             End If
+            ' Mono shows a dialog before its Load has run; one that pumps messages in Load (as
+            ' MBDirView does while it asks the device) is answered only once it is loaded.
+            If New StackTrace().GetFrames().Any(Function(frame) frame.GetMethod().Name = "OnLoad") Then Return
             For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                 If f.Visible AndAlso pending.Peek()(f) Then
                     pending.Dequeue()
