@@ -38,6 +38,36 @@ Friend Class frmModel
 		End Set
 	End Property
 
-	Private Sub InitializeComponent()
+	' Asks to change the device's model from HVersion to the NVersion chosen in frmUpdate.
+	Private Sub frmModel_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+		Me.Text = LoadString(151)
+		Label1.Text = "Change the model from " & EditionName(HVersion) & " to " & EditionName(NVersion) & "?"
+		Command2.Text = LoadString(26)
+		NoChange = True
+	End Sub
+
+	''' <summary>The edition's name, as PagingSet lists the letters F, P, W and L.</summary>
+	Friend Shared Function EditionName(ByVal Letter As String) As String
+		Select Case Letter
+			Case "F"
+				EditionName = LoadString(273)
+			Case "P"
+				EditionName = LoadString(274)
+			Case "L"
+				EditionName = LoadString(272)
+			Case Else
+				EditionName = LoadString(275)
+		End Select
+	End Function
+
+	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
+		ModelUpdate = True
+		HVersion = NVersion
+		NoChange = False
+		Close()
+	End Sub
+
+	Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
+		Close()
 	End Sub
 End Class

@@ -38,6 +38,25 @@ Friend Class frmPortProperty
 		End Set
 	End Property
 
-	Private Sub InitializeComponent()
+	' The baud rate of the device and the port, and the buffer size that the upgrade sends in.
+	Private Sub frmPortProperty_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+		Me.Text = LoadString(250)
+		Command2.Text = LoadString(26)
+		Combo1.Text = CStr(frmTerminal.DefInstance.AxMSCom.BaudRate)
+		Text1.Text = CStr(BufferSize)
+	End Sub
+
+	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
+		If Combo1.Text <> CStr(frmTerminal.DefInstance.AxMSCom.BaudRate) Then
+			If Not set_mbBaud(Combo1.Text, frmTerminal.DefInstance.AxMSCom.Settings, 0) Then
+				MsgBox("The MB did not answer OK to " & Combo1.Text & " baud.", MsgBoxStyle.Exclamation)
+			End If
+		End If
+		BufferSize = CShort(Val(Text1.Text))
+		Close()
+	End Sub
+
+	Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
+		Close()
 	End Sub
 End Class

@@ -235,7 +235,7 @@ GETFILE:
                 End If
                 GoTo SOFTVER
             Else
-                If user_only = True And ver_conflit() Then
+                If user_only = True AndAlso ver_conflit() Then
                     ReDim ct(0)
                     ct(0) = hSend
                     FileClose(ct)

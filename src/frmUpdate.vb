@@ -38,6 +38,41 @@ Friend Class frmUpdate
 		End Set
 	End Property
 
-	Private Sub InitializeComponent()
+	' For a user-only device: shows the serial number and edition that VerCmd read, and takes the
+	' edition to install.
+	Private Sub frmUpdate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+		Me.Text = LoadString(270)
+		GroupBox3.Text = LoadString(271)
+		optFlow0.Text = LoadString(273)
+		optFlow1.Text = LoadString(274)
+		optFlow2.Text = LoadString(275)
+		optFlow3.Text = LoadString(272)
+		Label3.Text = LoadString(276)
+		Command2.Text = LoadString(26)
+		Text3.Text = SerialOld
+		optFlow0.Checked = HVersion = "F"
+		optFlow1.Checked = HVersion = "P"
+		optFlow2.Checked = HVersion = "W"
+		optFlow3.Checked = HVersion = "L"
+		NoChange = True
+	End Sub
+
+	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
+		If optFlow3.Checked Then
+			NVersion = "L"
+		ElseIf optFlow0.Checked Then
+			NVersion = "F"
+		ElseIf optFlow1.Checked Then
+			NVersion = "P"
+		Else
+			NVersion = "W"
+		End If
+		SerialTxt = SerialOld
+		NoChange = False
+		Close()
+	End Sub
+
+	Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
+		Close()
 	End Sub
 End Class

@@ -38,6 +38,24 @@ Friend Class lineSpace
 		End Set
 	End Property
 
-	Private Sub InitializeComponent()
+	' Confirms the upgrade of a user-only device whose edition stays, with its serial number.
+	Private Sub lineSpace_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+		Me.Text = LoadString(151)
+		Label3.Text = LoadString(276)
+		Label1.Text = LoadString(271)
+		Command2.Text = LoadString(26)
+		Text3.Text = SerialOld
+		Text1.Text = frmModel.EditionName(HVersion)
+		NoChange = True
+	End Sub
+
+	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
+		SerialTxt = SerialOld
+		NoChange = False
+		Close()
+	End Sub
+
+	Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
+		Close()
 	End Sub
 End Class

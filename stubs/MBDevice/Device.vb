@@ -9,8 +9,12 @@
 '                     [-language N] [-old]
 '
 ' -line is the path that the program opens (default /tmp/mb-host); -code is the code character that
-' answers "pc <port> on" (default 1; 0, 17 or 26 ask for double braces); -version is the "ver"
-' answer, the version followed by the option digit (default 8.051); -old answers the old protocol.
+' answers "pc <port> on" (default 1; 0, 17 or 26 ask for double braces; 0x20 to 0x23 and 0x2A to
+' 0x2F are the boot modes, for the software upgrade); -version is the "ver" answer, the version
+' followed by the option digit (default 8.051), or for a user-only boot device (0x22, 0x2C) its
+' version, serial number, hardware letter and language digit (default V305123 12345678 P 1);
+' -old answers the old protocol. In boot mode the flashed image is kept in image.bin beside the
+' memory folder, and "mr" sends it (or a blank one).
 Module Device
 
     Private Const Capacity As Integer = 100000
@@ -31,6 +35,14 @@ Module Device
     Private Stored As MemoryStream
     Private Command As StringBuilder
     Private Braces As Integer
+    ' Boot mode: the device's answers are single state bytes.
+    Private Boot As Boolean
+    Private Hardware As String = "P"
+    Private Flashing As Integer = -1 ' bytes still to come of an image, -1 when none is coming
+    Private FlashSum As Integer
+    Private TestFile As Boolean ' the test-file transfer: bytes until a second of silence
+    Private Image As New MemoryStream
+    Private LastByte As Date
 
     Sub Main(ByVal args() As String)
         Dim i As Integer = 0
@@ -38,7 +50,7 @@ Module Device
             Select Case args(i)
                 Case "-line" : i += 1 : Line = args(i)
                 Case "-paper" : i += 1 : Paper = args(i)
-                Case "-code" : i += 1 : Code = CInt(args(i))
+                Case "-code" : i += 1 : Code = If(args(i).StartsWith("0x"), Convert.ToInt32(args(i).Substring(2), 16), CInt(args(i)))
                 Case "-version" : i += 1 : Version = args(i)
                 Case "-language" : i += 1 : Language = CInt(args(i))
                 Case "-old" : OldProtocol = True
@@ -52,6 +64,10 @@ Module Device
         End If
         Directory.CreateDirectory(Memory)
         If Paper Is Nothing Then Paper = Path.Combine(Path.GetDirectoryName(Memory), "paper.txt")
+        Boot = (Code >= &H20 And Code <= &H23) Or (Code >= &H2A And Code <= &H2F)
+        If Boot And (Code = &H22 Or Code = &H2C) And Version = "8.051" Then Version = "V305123" & "12345678" & Hardware & "1"
+        If Boot And Version.Length >= 17 Then Hardware = Version.Substring(15, 1)
+        If Boot Then Image.Write(Enumerable.Repeat(CByte(&HFF), 256).ToArray(), 0, 256)
 
         ' Links left by an earlier run that was stopped would point at no terminal.
         File.Delete(Line)
@@ -69,6 +85,11 @@ Module Device
             Dim reader As New Thread(Sub() Listen(input))
             reader.IsBackground = True
             reader.Start()
+            If Boot Then
+                Dim watch As New Thread(AddressOf WatchSilence)
+                watch.IsBackground = True
+                watch.Start()
+            End If
             Do
                 Dim typed As String = Console.ReadLine()
                 If typed Is Nothing Then Exit Do
@@ -122,6 +143,18 @@ Module Device
     ''' <summary>One byte from the program: a brace opens or closes a command, anything else is data.</summary>
     Private Sub Take(ByVal b As Byte)
         Dim c As Char = ChrW(b)
+        LastByte = Now
+        If TestFile Then
+            Image.WriteByte(b)
+            Return
+        End If
+        If Flashing > 0 Then
+            Image.WriteByte(b)
+            FlashSum = (FlashSum + b) Mod 256
+            Flashing -= 1
+            If Flashing = 0 Then FlashDone()
+            Return
+        End If
         If Command Is Nothing Then
             If c = "{"c Then
                 Command = New StringBuilder
@@ -136,7 +169,9 @@ Module Device
             Dim text As String = Command.ToString()
             Command = Nothing
             Log("command: " & text)
-            Thread.Sleep(200)
+            ' The program reads a reply only once it waits for one: after "flash" it sets its
+            ' flash state at the end of a 100 ms wait, so that answer comes later than the others.
+            Thread.Sleep(If(text.Trim() = "flash", 500, 200))
             Execute(text)
         Else
             Command.Append(c)
@@ -169,6 +204,7 @@ Module Device
             Case "pc"
                 If words.Length = 3 And last = "on" Then
                     PcOn = True
+                    Flashing = -1
                     If Not OldProtocol Then Send("{PC" & ChrW(Code) & "}")
                 ElseIf last = "off" Then
                     PcOn = False
@@ -177,7 +213,9 @@ Module Device
             Case "pcr"
                 If Not OldProtocol Then Send(Report())
             Case "ver"
-                If OldProtocol Then
+                If Boot And Version.Length >= 17 Then
+                    Send(Version.Substring(0, 15) & Hardware & Version.Substring(16))
+                ElseIf OldProtocol Then
                     Send(If(Version.EndsWith("0"), "STANDARD", "OPTION 2") & " VERSION " & Version.Substring(0, Version.Length - 1) & vbCrLf & LanguageName() & vbCrLf)
                 Else
                     Send(Version)
@@ -230,8 +268,88 @@ Module Device
                     Log("end of text")
                 End If
             Case "sbd"
+                Log("baud: " & last)
                 Send("OK")
+            Case "vch", "vch1"
+                Change(verb, text.Trim().Substring(verb.Length).Trim())
+            Case "flash"
+                If words.Length = 4 Then
+                    ' flash <length> <sum> <ext>: the image follows.
+                    FlashSum = 0
+                    Image = New MemoryStream
+                    Flashing = CInt(words(1))
+                    Expected = CInt(words(2))
+                    Log("flash: " & Flashing & " bytes")
+                    Send(ChrW(3))
+                Else
+                    Send(ChrW(2))
+                    If Code = &H20 Or Code = &H23 Or Code = &H2A Or Code = &H2D Then
+                        Image = New MemoryStream
+                        TestFile = True
+                    End If
+                End If
+            Case "foff"
+                Flashing = -1
+                TestFile = False
+                Log("flash off")
+            Case "mr"
+                Send(Encoding.GetEncoding(28591).GetString(Image.ToArray()))
+                Log("memory sent: " & Image.Length & " bytes")
         End Select
+    End Sub
+
+    Private Expected As Integer
+
+    ''' <summary>
+    ''' vch NAME SERIAL H[lang]: the 7-character file name, the serial number, the hardware letter
+    ''' and, on an MB25C (codes 0x2A to 0x2F), the language digit, all run together. Accepted (4)
+    ''' with a serial number and a known letter, else refused (5); vch1 changes the model.
+    ''' </summary>
+    Private Sub Change(ByVal verb As String, ByVal rest As String)
+        Dim mb25c As Boolean = Code > &H28
+        Dim tail As Integer = If(mb25c, 2, 1)
+        If rest.Length < 7 + tail Then
+            Log(verb & ": refused")
+            Send(ChrW(5))
+            Return
+        End If
+        Dim letter As String = rest.Substring(rest.Length - tail, 1)
+        Dim number As String = rest.Substring(7, rest.Length - 7 - tail)
+        Log(verb & ": " & rest.Substring(0, 7) & " " & number & " " & letter & If(mb25c, " " & rest.Substring(rest.Length - 1), ""))
+        If number = "" Or Not "FPWL".Contains(letter) Then
+            Send(ChrW(5))
+            Return
+        End If
+        If verb = "vch1" Then
+            Hardware = letter
+            Log("model: " & Hardware)
+        End If
+        Send(ChrW(4))
+    End Sub
+
+    Private Sub FlashDone()
+        File.WriteAllBytes(Path.Combine(Path.GetDirectoryName(Memory), "image.bin"), Image.ToArray())
+        Flashing = -1
+        If FlashSum = Expected Then
+            Log("flashed: " & Image.Length & " bytes, sum " & FlashSum)
+            Send(ChrW(4))
+        Else
+            Log("flash sum wrong: " & FlashSum & " for " & Expected)
+            Send(ChrW(7))
+        End If
+    End Sub
+
+    ''' <summary>The test file ends with a second of silence; then the device answers 4.</summary>
+    Private Sub WatchSilence()
+        Do
+            Thread.Sleep(100)
+            If TestFile AndAlso Image.Length > 0 AndAlso Now - LastByte > TimeSpan.FromSeconds(1) Then
+                TestFile = False
+                File.WriteAllBytes(Path.Combine(Path.GetDirectoryName(Memory), "image.bin"), Image.ToArray())
+                Log("test file: " & Image.Length & " bytes")
+                Send(ChrW(4))
+            End If
+        Loop
     End Sub
 
     Private Sub SendFile(ByVal found As String)
