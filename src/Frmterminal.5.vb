@@ -641,14 +641,14 @@ Partial Friend Class frmTerminal
                 ToolTip1.SetToolTip(imgConnected.Item(1), LoadString(106))
                 ToolTip1.SetToolTip(imgNotConnected.Item(1), LoadString(106))
 
-                ' A newer-protocol device in boot mode shows only the upgrade command. The file,
-                ' emboss and chat functions are hidden.
+                ' A newer-protocol device in boot mode shows only the upgrade command and the
+                ' memory dump (File > Receive). The other file, emboss and chat functions are hidden.
                 If MBNewVersion And BootVersion Then
                     Text1.Visible = False
                     Frame1.Item(1).Visible = False
                     mnuMimicConnect.Enabled = False
                     mnuUpgradeMB.Enabled = True
-                    mnuReceiveFile.Enabled = False
+                    mnuReceiveFile.Enabled = True
                     mnuPortSettings.Visible = Not BootLoad
 
                     If TestVer > 0 Then

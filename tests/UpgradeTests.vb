@@ -159,6 +159,7 @@ Public Class UpgradeTests
                        Dim form As frmTerminal = StartProgram()
                        Try
                            Connect(form, device)
+                           Assert.True(form.mnuReceiveFile.Enabled)
                            Dim answers As Answers = Answer(FileName(saved))
                            form.mnuReceiveFile.PerformClick()
                            Assert.True(answers.Done())
