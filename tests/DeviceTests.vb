@@ -4,129 +4,94 @@ Public Class DeviceTests
     <Fact>
     Public Sub ConnectShowsModelVersionAndLanguage()
         Using device As New StandIn()
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           Assert.Equal("Mountbatten Writer Plus Version 8.05, English U.S.", form.Settings.Text)
-                           Assert.Equal("MB Connected", form.Text0.Text)
-                           Assert.True(form.mnuMBDisconnect.Enabled)
-                           Assert.True(form.mnuSendText.Enabled)
-                           Assert.True(device.Saw("command: pcr"))
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                Assert.Equal("Mountbatten Writer Plus Version 8.05, English U.S.", form.Settings.Text)
+                Assert.Equal("MB Connected", form.Text0.Text)
+                Assert.True(form.mnuMBDisconnect.Enabled)
+                Assert.True(form.mnuSendText.Enabled)
+                Assert.True(device.Saw("command: pcr"))
+            End Sub)
         End Using
     End Sub
 
     <Fact>
     Public Sub ConnectOverTheOldProtocol()
         Using device As New StandIn("-old", "-version", "2.51")
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           Assert.False(Module1.MBNewVersion)
-                           Assert.Equal("cs", Module1.MBPort)
-                           Assert.Equal("Mountbatten Option 2 Version 2.5, English Canada", form.Settings.Text)
-                           Assert.True(device.Saw("command: blit on"))
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                Assert.False(Module1.MBNewVersion)
+                Assert.Equal("cs", Module1.MBPort)
+                Assert.Equal("Mountbatten Option 2 Version 2.5, English Canada", form.Settings.Text)
+                Assert.True(device.Saw("command: blit on"))
+            End Sub)
         End Using
     End Sub
 
     <Fact>
     Public Sub DisconnectSendsTheOffCommandsAndClosesThePort()
         Using device As New StandIn()
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           form.mnuMBDisconnect.PerformClick()
-                           Assert.True(device.Saw("command: pc s1 off"))
-                           Assert.True(device.Saw("command: nw off"))
-                           Assert.False(form.AxMSCom.IsOpen)
-                           Assert.False(Module1.MBOpen)
-                           Assert.True(form.mnuMBConnect.Enabled)
-                           Assert.False(form.mnuSendText.Enabled)
-                           Assert.Equal("MB Disconnected", form.Text0.Text)
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                form.mnuMBDisconnect.PerformClick()
+                Assert.True(device.Saw("command: pc s1 off"))
+                Assert.True(device.Saw("command: nw off"))
+                Assert.False(form.AxMSCom.IsOpen)
+                Assert.False(Module1.MBOpen)
+                Assert.True(form.mnuMBConnect.Enabled)
+                Assert.False(form.mnuSendText.Enabled)
+                Assert.Equal("MB Disconnected", form.Text0.Text)
+            End Sub)
         End Using
     End Sub
 
     <Fact>
     Public Sub EmbosserFollowsTheIndicator()
         Using device As New StandIn()
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           Assert.True(Module1.embOff)
-                           ClickOn(form.imgNotConnected(1))
-                           Assert.True(device.Saw("embosser: on"))
-                           Assert.False(Module1.embOff)
-                           Assert.Equal("Embosser On", form.Text1.Text)
-                           ClickOn(form.imgConnected(1))
-                           Assert.True(device.Saw("embosser: off"))
-                           Assert.True(Module1.embOff)
-                           Assert.True(form.mnuMimicConnect.Enabled)
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                Assert.True(Module1.embOff)
+                ClickOn(form.imgNotConnected(1))
+                Assert.True(device.Saw("embosser: on"))
+                Assert.False(Module1.embOff)
+                Assert.Equal("Embosser On", form.Text1.Text)
+                ClickOn(form.imgConnected(1))
+                Assert.True(device.Saw("embosser: off"))
+                Assert.True(Module1.embOff)
+                Assert.True(form.mnuMimicConnect.Enabled)
+            End Sub)
         End Using
     End Sub
 
     <Fact>
     Public Sub ChatSendsTypedKeysAndShowsTheEcho()
         Using device As New StandIn()
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           form.mnuChatMode.PerformClick()
-                           Assert.True(device.Saw("echo: on"))
-                           Assert.False(form.txtTerm.ReadOnly)
-                           Press(form.txtTerm, "h"c)
-                           Press(form.txtTerm, "i"c)
-                           Assert.True(WaitFor(Function() form.txtTerm.Text.Contains("hi")))
-                           form.mnuChatMode.PerformClick()
-                           Assert.True(device.Saw("echo: off"))
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                form.mnuChatMode.PerformClick()
+                Assert.True(device.Saw("echo: on"))
+                Assert.False(form.txtTerm.ReadOnly)
+                Press(form.txtTerm, "h"c)
+                Press(form.txtTerm, "i"c)
+                Assert.True(WaitFor(Function() form.txtTerm.Text.Contains("hi")))
+                form.mnuChatMode.PerformClick()
+                Assert.True(device.Saw("echo: off"))
+            End Sub)
         End Using
     End Sub
 
     <Fact>
     Public Sub MimicShowsTextTypedOnTheDevice()
         Using device As New StandIn()
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Dim answers As Answers = Answer(ChoosePort(device.Line))
-                           form.mnuMimicConnect.PerformClick()
-                           Assert.True(answers.Done())
-                           Assert.True(Module1.mimicOn)
-                           Assert.EndsWith(" - " & device.Line, form.Settings.Text)
-                           device.Type("typed on the MB")
-                           Assert.True(WaitFor(Function() form.txtTerm.Text.Contains("typed on the MB")))
-                           answers = Answer(Message("No"))
-                           form.mnuMimicDisconnect.PerformClick()
-                           Assert.True(answers.Done())
-                           Assert.False(Module1.mimicOn)
-                           Assert.False(form.AxMSCom.IsOpen)
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithProgram(Sub(form)
+                Dim answers As Answers = Answer(ChoosePort(device.Line))
+                form.mnuMimicConnect.PerformClick()
+                Assert.True(answers.Done())
+                Assert.True(Module1.mimicOn)
+                Assert.EndsWith(" - " & device.Line, form.Settings.Text)
+                device.Type("typed on the MB")
+                Assert.True(WaitFor(Function() form.txtTerm.Text.Contains("typed on the MB")))
+                answers = Answer(Message("No"))
+                form.mnuMimicDisconnect.PerformClick()
+                Assert.True(answers.Done())
+                Assert.False(Module1.mimicOn)
+                Assert.False(form.AxMSCom.IsOpen)
+            End Sub)
         End Using
     End Sub
 
@@ -135,21 +100,15 @@ Public Class DeviceTests
         Using device As New StandIn()
             Dim text As String = Path.Combine(device.Folder, "letter.txt")
             File.WriteAllText(text, "Dear reader," & vbCrLf & "this is embossed." & vbCrLf)
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           Dim answers As Answers = Answer(FileName(text))
-                           form.mnuEmbossFile.PerformClick()
-                           Assert.True(answers.Done())
-                           Assert.True(device.Saw("embosser: on"))
-                           Assert.True(WaitFor(Function() File.Exists(device.Paper) AndAlso File.ReadAllText(device.Paper).Contains("this is embossed.")))
-                           Assert.Equal(device.Folder, Module1.FileDir)
-                           Assert.True(form.mnuEmbossFile.Enabled)
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                Dim answers As Answers = Answer(FileName(text))
+                form.mnuEmbossFile.PerformClick()
+                Assert.True(answers.Done())
+                Assert.True(device.Saw("embosser: on"))
+                Assert.True(WaitFor(Function() File.Exists(device.Paper) AndAlso File.ReadAllText(device.Paper).Contains("this is embossed.")))
+                Assert.Equal(device.Folder, Module1.FileDir)
+                Assert.True(form.mnuEmbossFile.Enabled)
+            End Sub)
         End Using
     End Sub
 

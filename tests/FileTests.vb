@@ -12,19 +12,13 @@ Public Class FileTests
         Using device As New StandIn()
             Dim text As String = Greeting(device)
             Dim saved As String = Path.Combine(device.Folder, "received.txt")
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           Dim answers As Answers = Answer(OnForm(Of MBDirView)(Sub(d) d.Command1.PerformClick()), FileName(saved))
-                           form.mnuReceiveFile.PerformClick()
-                           Assert.True(answers.Done())
-                           Assert.Equal("GREETING.TXT", Module1.ReceiveFileName)
-                           Assert.True(device.Saw("sent: greeting.txt"))
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                Dim answers As Answers = Answer(OnForm(Of MBDirView)(Sub(d) d.Command1.PerformClick()), FileName(saved))
+                form.mnuReceiveFile.PerformClick()
+                Assert.True(answers.Done())
+                Assert.Equal("GREETING.TXT", Module1.ReceiveFileName)
+                Assert.True(device.Saw("sent: greeting.txt"))
+            End Sub)
             Assert.Equal(text, File.ReadAllText(saved))
         End Using
     End Sub
@@ -33,23 +27,17 @@ Public Class FileTests
     Public Sub DisplayShowsTheFileThenTheMenusComeBack()
         Using device As New StandIn()
             Greeting(device)
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           Dim answers As Answers = Answer(OnForm(Of MBDirView)(Sub(d) d.Command1.PerformClick()))
-                           form.mnuDisplayFile.PerformClick()
-                           Assert.True(answers.Done())
-                           Assert.False(form.mnuDisplayFile.Enabled)
-                           Assert.True(WaitFor(Function() form.txtTerm.Text.Contains("HELLO FROM THE MB")))
-                           ' Timer4 gives the menus back after five seconds of silence.
-                           Assert.True(WaitFor(Function() form.mnuDisplayFile.Enabled, 15))
-                           Assert.True(form.txtTerm.ReadOnly)
-                           Assert.Equal(0S, Module1.DisplayFile)
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                Dim answers As Answers = Answer(OnForm(Of MBDirView)(Sub(d) d.Command1.PerformClick()))
+                form.mnuDisplayFile.PerformClick()
+                Assert.True(answers.Done())
+                Assert.False(form.mnuDisplayFile.Enabled)
+                Assert.True(WaitFor(Function() form.txtTerm.Text.Contains("HELLO FROM THE MB")))
+                ' Timer4 gives the menus back after five seconds of silence.
+                Assert.True(WaitFor(Function() form.mnuDisplayFile.Enabled, 15))
+                Assert.True(form.txtTerm.ReadOnly)
+                Assert.Equal(0S, Module1.DisplayFile)
+            End Sub)
         End Using
     End Sub
 
@@ -58,23 +46,17 @@ Public Class FileTests
         Using device As New StandIn()
             Dim note As String = Path.Combine(device.Folder, "note.txt")
             File.WriteAllText(note, "A NOTE FOR THE MB" & vbCrLf)
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           Dim answers As Answers = Answer(FileName(note), OnForm(Of MBDirView)(Sub(d)
-                                                                                                    d.Text1.Text = "note"
-                                                                                                    d.cmdStore.PerformClick()
-                                                                                                End Sub))
-                           form.mnuSendText.PerformClick()
-                           Assert.True(answers.Done())
-                           Assert.True(device.Saw("command: begin NOTE"))
-                           Assert.True(device.Saw("stored: NOTE"))
-                           Assert.True(form.mnuSendText.Enabled)
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                Dim answers As Answers = Answer(FileName(note), OnForm(Of MBDirView)(Sub(d)
+                                                                                         d.Text1.Text = "note"
+                                                                                         d.cmdStore.PerformClick()
+                                                                                     End Sub))
+                form.mnuSendText.PerformClick()
+                Assert.True(answers.Done())
+                Assert.True(device.Saw("command: begin NOTE"))
+                Assert.True(device.Saw("stored: NOTE"))
+                Assert.True(form.mnuSendText.Enabled)
+            End Sub)
             Assert.Equal("A NOTE FOR THE MB" & vbCrLf, File.ReadAllText(Path.Combine(device.Memory, "NOTE")))
         End Using
     End Sub
@@ -84,21 +66,15 @@ Public Class FileTests
         Using device As New StandIn()
             Dim note As String = Path.Combine(device.Folder, "note.txt")
             File.WriteAllText(note, "EMBOSS THIS NOTE" & vbCrLf)
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           ClickOn(form.imgNotConnected(1))
-                           Assert.True(device.Saw("embosser: on"))
-                           Dim answers As Answers = Answer(FileName(note), OnForm(Of MBDirView)(Sub(d) d.cmdEmboss.PerformClick()))
-                           form.mnuSendText.PerformClick()
-                           Assert.True(answers.Done())
-                           Assert.True(device.Saw("end of text"))
-                           Assert.False(Module1.embOff)
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                ClickOn(form.imgNotConnected(1))
+                Assert.True(device.Saw("embosser: on"))
+                Dim answers As Answers = Answer(FileName(note), OnForm(Of MBDirView)(Sub(d) d.cmdEmboss.PerformClick()))
+                form.mnuSendText.PerformClick()
+                Assert.True(answers.Done())
+                Assert.True(device.Saw("end of text"))
+                Assert.False(Module1.embOff)
+            End Sub)
             Assert.Contains("EMBOSS THIS NOTE", File.ReadAllText(device.Paper))
         End Using
     End Sub
@@ -110,22 +86,16 @@ Public Class FileTests
             File.WriteAllText(Path.Combine(device.Memory, "long.brl"), New String("x"c, 2500))
             Dim listed As New List(Of String)
             Dim free As String = Nothing
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           Dim answers As Answers = Answer(OnForm(Of MBDirView)(Sub(d)
-                                                                                   listed.AddRange(d.List1.Items.Cast(Of String))
-                                                                                   free = d.Label2.Text
-                                                                                   d.Command2.PerformClick()
-                                                                               End Sub))
-                           form.mnuMBMemory.PerformClick()
-                           Assert.True(answers.Done())
-                           Assert.Equal(0S, Module1.DirRet)
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                Dim answers As Answers = Answer(OnForm(Of MBDirView)(Sub(d)
+                                                                        listed.AddRange(d.List1.Items.Cast(Of String))
+                                                                        free = d.Label2.Text
+                                                                        d.Command2.PerformClick()
+                                                                    End Sub))
+                form.mnuMBMemory.PerformClick()
+                Assert.True(answers.Done())
+                Assert.Equal(0S, Module1.DirRet)
+            End Sub)
             Assert.Equal({"GREETING.TXT" & Space(8) & " 1", "LONG.BRL" & Space(12) & " 3"}, listed)
             Assert.Equal((100000 - 19 - 2500).ToString(), free)
         End Using

@@ -13,30 +13,25 @@ Public Class ParserTests
 
     <Fact>
     Public Sub ReportLongLayoutShiftsTheLastFieldsAndKeepsTheOldChannel()
-        UI.Run(Sub()
-                   Dim form As frmTerminal = StartProgram()
-                   Try
-                       Module1.MBNewVersion = True
-                       Dim fields() As Integer = {1, 400, 100, 4, 110, 100, 250, 100, 26, 1, 0, 0, 0, 0, 0, 0, 0, 0, 1, 0, 0, 7, 8, 9, 3, 4, 5, 6, 1}
-                       Reply(String.Join(", ", fields))
-                       Assert.True(Module1.TmpStr.Length >= 90)
-                       Module1.RepAllCmd()
-                       ' The kept value is channel 3's "on" field, already read from this reply.
-                       Assert.Equal(1S, Module1.DevInfo(16))
-                       Assert.Equal(7S, Module1.DevInfo(3))
-                       Assert.Equal(2S, Module1.DevInfo(8))
-                       Assert.Equal(3S, Module1.DevInfo(9))
-                       Assert.Equal(9S, Module1.DevInfo(13))
-                       Assert.Equal(4S, Module1.DevInfo(14))
-                       Assert.Equal(5S, Module1.DevInfo(15))
-                       Assert.True(Module1.Advance)
-                       Assert.Equal(20, Module1.FrmInfo(4))
-                       ' Language 26 asks for double braces.
-                       Assert.Equal("{{", Module1.StartCmd)
-                   Finally
-                       CloseProgram(form)
-                   End Try
-               End Sub)
+        WithProgram(Sub(form)
+            Module1.MBNewVersion = True
+            Dim fields() As Integer = {1, 400, 100, 4, 110, 100, 250, 100, 26, 1, 0, 0, 0, 0, 0, 0, 0, 0, 1, 0, 0, 7, 8, 9, 3, 4, 5, 6, 1}
+            Reply(String.Join(", ", fields))
+            Assert.True(Module1.TmpStr.Length >= 90)
+            Module1.RepAllCmd()
+            ' The kept value is channel 3's "on" field, already read from this reply.
+            Assert.Equal(1S, Module1.DevInfo(16))
+            Assert.Equal(7S, Module1.DevInfo(3))
+            Assert.Equal(2S, Module1.DevInfo(8))
+            Assert.Equal(3S, Module1.DevInfo(9))
+            Assert.Equal(9S, Module1.DevInfo(13))
+            Assert.Equal(4S, Module1.DevInfo(14))
+            Assert.Equal(5S, Module1.DevInfo(15))
+            Assert.True(Module1.Advance)
+            Assert.Equal(20, Module1.FrmInfo(4))
+            ' Language 26 asks for double braces.
+            Assert.Equal("{{", Module1.StartCmd)
+        End Sub)
     End Sub
 
     <Fact>

@@ -71,6 +71,14 @@ Friend Module Steps
         Assert.True(Module1.MBOpen)
     End Sub
 
+    ''' <summary>Runs body with the main window started and connected to the stand-in.</summary>
+    Sub WithDevice(ByVal device As StandIn, ByVal body As Action(Of frmTerminal))
+        WithProgram(Sub(form)
+                        Connect(form, device)
+                        body(form)
+                    End Sub)
+    End Sub
+
     ''' <summary>A click on a picture box or other control, as the mouse gives it.</summary>
     Sub ClickOn(ByVal target As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {EventArgs.Empty})

@@ -7,22 +7,17 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartShowsEnglishTextsAndTheLanguageMenu()
-        UI.Run(Sub()
-                   Dim form As frmTerminal = StartProgram()
-                   Try
-                       Assert.Equal("&Tools", form.MenuTools.Text)
-                       Assert.Equal("Interface &Language", form.MenuLanguage.Text)
-                       Assert.Equal("Receive and save file from MB", form.OpenLogFile.ToolTipText)
-                       Assert.Equal("Chat Off", form.Controls.OfType(Of StatusBar).Single().Panels(0).Text)
-                       Dim version As Version = Reflection.Assembly.GetEntryAssembly().GetName().Version
-                       Assert.Equal(String.Format("WelriNex V{0}.{1}", version.Major, version.Minor), form.Text)
-                       Dim english As MenuItem = form.MenuLanguage.MenuItems.Cast(Of MenuItem).Single(Function(m) CInt(m.Tag) = 1033)
-                       Assert.Equal("English", english.Text)
-                       Assert.True(english.Checked)
-                   Finally
-                       CloseProgram(form)
-                   End Try
-               End Sub)
+        WithProgram(Sub(form)
+            Assert.Equal("&Tools", form.MenuTools.Text)
+            Assert.Equal("Interface &Language", form.MenuLanguage.Text)
+            Assert.Equal("Receive and save file from MB", form.OpenLogFile.ToolTipText)
+            Assert.Equal("Chat Off", form.Controls.OfType(Of StatusBar).Single().Panels(0).Text)
+            Dim version As Version = Reflection.Assembly.GetEntryAssembly().GetName().Version
+            Assert.Equal(String.Format("WelriNex V{0}.{1}", version.Major, version.Minor), form.Text)
+            Dim english As MenuItem = form.MenuLanguage.MenuItems.Cast(Of MenuItem).Single(Function(m) CInt(m.Tag) = 1033)
+            Assert.Equal("English", english.Text)
+            Assert.True(english.Checked)
+        End Sub)
     End Sub
 
     <Fact>
@@ -31,26 +26,16 @@ Public Class StartTests
         Directory.CreateDirectory(folder)
         File.WriteAllText(Path.Combine(folder, "strings.txt"), "0" & vbTab & "&Datei" & vbLf & "1031" & vbTab & "Deutsch" & vbLf)
         Try
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Dim german As MenuItem = form.MenuLanguage.MenuItems.Cast(Of MenuItem).Single(Function(m) CInt(m.Tag) = 1031)
-                           german.PerformClick()
-                           Assert.Equal("Deutsch", german.Text)
-                           Assert.Equal("&Datei", form.mnuFile.Text)
-                           Assert.True(german.Checked)
-                           Assert.Equal(1031, Registry.GetValue("HKEY_CURRENT_USER\Software\MB-Comm", "InterfaceLanguage", 0))
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                       ' The next start reads the stored choice.
-                       form = StartProgram(False)
-                       Try
-                           Assert.Equal("&Datei", form.mnuFile.Text)
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithProgram(Sub(form)
+                Dim german As MenuItem = form.MenuLanguage.MenuItems.Cast(Of MenuItem).Single(Function(m) CInt(m.Tag) = 1031)
+                german.PerformClick()
+                Assert.Equal("Deutsch", german.Text)
+                Assert.Equal("&Datei", form.mnuFile.Text)
+                Assert.True(german.Checked)
+                Assert.Equal(1031, Registry.GetValue("HKEY_CURRENT_USER\Software\MB-Comm", "InterfaceLanguage", 0))
+            End Sub)
+            ' The next start reads the stored choice.
+            WithProgram(Sub(form) Assert.Equal("&Datei", form.mnuFile.Text), False)
         Finally
             Directory.Delete(folder, True)
         End Try
@@ -58,20 +43,15 @@ Public Class StartTests
 
     <Fact>
     Public Sub AboutShowsTheVersion()
-        UI.Run(Sub()
-                   Dim form As frmTerminal = StartProgram()
-                   Try
-                       Dim seen As New List(Of String)
-                       Dim answers As Answers = Answer(Message("OK", seen))
-                       form.mnuHelpAbout.PerformClick()
-                       Assert.True(answers.Done())
-                       ' My.Application.Info describes the entry assembly: the program, or here the test runner.
-                       Dim version As Version = Reflection.Assembly.GetEntryAssembly().GetName().Version
-                       Assert.StartsWith(String.Format("WelriNex Version {0}.{1} ({2})", version.Major, version.Minor, version.Build), seen.Single())
-                   Finally
-                       CloseProgram(form)
-                   End Try
-               End Sub)
+        WithProgram(Sub(form)
+            Dim seen As New List(Of String)
+            Dim answers As Answers = Answer(Message("OK", seen))
+            form.mnuHelpAbout.PerformClick()
+            Assert.True(answers.Done())
+            ' My.Application.Info describes the entry assembly: the program, or here the test runner.
+            Dim version As Version = Reflection.Assembly.GetEntryAssembly().GetName().Version
+            Assert.StartsWith(String.Format("WelriNex Version {0}.{1} ({2})", version.Major, version.Minor, version.Build), seen.Single())
+        End Sub)
     End Sub
 
     <Fact>

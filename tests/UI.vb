@@ -66,6 +66,18 @@ Friend Module UI
         Return form
     End Function
 
+    ''' <summary>Runs body on the UI thread with the main window started, and closes the window after.</summary>
+    Sub WithProgram(ByVal body As Action(Of frmTerminal), Optional ByVal freshSettings As Boolean = True)
+        Run(Sub()
+                Dim form As frmTerminal = StartProgram(freshSettings)
+                Try
+                    body(form)
+                Finally
+                    CloseProgram(form)
+                End Try
+            End Sub)
+    End Sub
+
     ''' <summary>Closes the main window, answering No where it offers to save the screen.</summary>
     Sub CloseProgram(ByVal form As frmTerminal)
         Dim answers As Answers = Answer(Message("No"))

@@ -28,23 +28,17 @@ Public Class UpgradeTests
         Using device As New StandIn("-code", "0x21")
             Dim hex As String = WriteHex(device.Folder, "mb80600.hex")
             Dim seen As New List(Of String)
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           Assert.True(Module1.BootVersion)
-                           Assert.Equal("MB in boot mode", form.Settings.Text)
-                           Dim answers As Answers = Answer(OnForm(Of PagingSet)(Sub(p)
-                                                                                   p.Text3.Text = "12345678"
-                                                                                   p.optFlow1.Checked = True
-                                                                                   p.Command1.PerformClick()
-                                                                               End Sub), FileName(hex), Message("OK", seen))
-                           form.mnuUpgradeMB.PerformClick()
-                           Assert.True(answers.Done())
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                Assert.True(Module1.BootVersion)
+                Assert.Equal("MB in boot mode", form.Settings.Text)
+                Dim answers As Answers = Answer(OnForm(Of PagingSet)(Sub(p)
+                                                                        p.Text3.Text = "12345678"
+                                                                        p.optFlow1.Checked = True
+                                                                        p.Command1.PerformClick()
+                                                                    End Sub), FileName(hex), Message("OK", seen))
+                form.mnuUpgradeMB.PerformClick()
+                Assert.True(answers.Done())
+            End Sub)
             Assert.True(device.Saw("vch: MB80600 12345678 P"))
             Assert.True(device.Saw("flashed: " & Data.Length & " bytes"))
             Assert.Equal(Data, Flashed(device))
@@ -56,25 +50,19 @@ Public Class UpgradeTests
     Public Sub UserOnlyModelChangeSendsVch1()
         Using device As New StandIn("-code", "0x2C")
             Dim seen As New List(Of String)
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           Assert.Equal("12345678", Module1.SerialOld)
-                           Assert.Equal("P", Module1.HVersion)
-                           Dim answers As Answers = Answer(OnForm(Of frmUpdate)(Sub(u)
-                                                                                   u.optFlow2.Checked = True
-                                                                                   u.Command1.PerformClick()
-                                                                               End Sub),
-                                                           OnForm(Of frmModel)(Sub(m) m.Command1.PerformClick()),
-                                                           OnForm(Of SelLanguage)(Sub(l) l.Command1.PerformClick()),
-                                                           Message("OK", seen))
-                           form.mnuUpgradeMB.PerformClick()
-                           Assert.True(answers.Done())
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                Assert.Equal("12345678", Module1.SerialOld)
+                Assert.Equal("P", Module1.HVersion)
+                Dim answers As Answers = Answer(OnForm(Of frmUpdate)(Sub(u)
+                                                                        u.optFlow2.Checked = True
+                                                                        u.Command1.PerformClick()
+                                                                    End Sub),
+                                                OnForm(Of frmModel)(Sub(m) m.Command1.PerformClick()),
+                                                OnForm(Of SelLanguage)(Sub(l) l.Command1.PerformClick()),
+                                                Message("OK", seen))
+                form.mnuUpgradeMB.PerformClick()
+                Assert.True(answers.Done())
+            End Sub)
             Assert.True(device.Saw("vch1: V305123 12345678 W 1"))
             Assert.True(device.Saw("model: W"))
             Assert.Equal("The model has been changed. Switch the MB off and on, then connect again.", seen.Single())
@@ -86,17 +74,11 @@ Public Class UpgradeTests
         Using device As New StandIn("-code", "0x22", "-version", "V30512312345678L1")
             Dim hex As String = WriteHex(device.Folder, "v309999.hex")
             Dim seen As New List(Of String)
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           Dim answers As Answers = Answer(OnForm(Of lineSpace)(Sub(l) l.Command1.PerformClick()), FileName(hex), Message("OK", seen))
-                           form.mnuUpgradeMB.PerformClick()
-                           Assert.True(answers.Done())
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                Dim answers As Answers = Answer(OnForm(Of lineSpace)(Sub(l) l.Command1.PerformClick()), FileName(hex), Message("OK", seen))
+                form.mnuUpgradeMB.PerformClick()
+                Assert.True(answers.Done())
+            End Sub)
             Assert.True(device.Saw("vch: V309999 12345678 L"))
             Assert.Equal(Data, Flashed(device))
             Assert.Equal("The MB software has been upgraded.", seen.Single())
@@ -109,18 +91,12 @@ Public Class UpgradeTests
             Dim sfx As String = Path.Combine(device.Folder, "check.sfx")
             File.WriteAllBytes(sfx, Text.Encoding.ASCII.GetBytes("HEADER123ABCDEX" & New String("t"c, 300)))
             Dim seen As New List(Of String)
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           Assert.Equal(1, Module1.TestVer)
-                           Dim answers As Answers = Answer(FileName(sfx), Message("OK", seen))
-                           form.mnuUpgradeMB.PerformClick()
-                           Assert.True(answers.Done())
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                Assert.Equal(1, Module1.TestVer)
+                Dim answers As Answers = Answer(FileName(sfx), Message("OK", seen))
+                form.mnuUpgradeMB.PerformClick()
+                Assert.True(answers.Done())
+            End Sub)
             ' The fifteenth byte is read past and not sent.
             Assert.True(device.Saw("test file: 314 bytes"))
             Assert.Equal("HEADER123ABCDE" & New String("t"c, 300), Text.Encoding.ASCII.GetString(Flashed(device)))
@@ -131,23 +107,17 @@ Public Class UpgradeTests
     <Fact>
     Public Sub PortSettingsChangeTheRateAndTheBuffer()
         Using device As New StandIn("-code", "0x21")
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           Assert.True(form.mnuPortSettings.Visible)
-                           form.mnuPortSettings.PerformClick()
-                           Dim settings As frmPortProperty = Application.OpenForms.OfType(Of frmPortProperty).Single()
-                           settings.Combo1.Text = "38400"
-                           settings.Text1.Text = "256"
-                           settings.Command1.PerformClick()
-                           Assert.True(device.Saw("baud: 38400"))
-                           Assert.Equal(38400, form.AxMSCom.BaudRate)
-                           Assert.Equal(256S, Module1.BufferSize)
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                Assert.True(form.mnuPortSettings.Visible)
+                form.mnuPortSettings.PerformClick()
+                Dim settings As frmPortProperty = Application.OpenForms.OfType(Of frmPortProperty).Single()
+                settings.Combo1.Text = "38400"
+                settings.Text1.Text = "256"
+                settings.Command1.PerformClick()
+                Assert.True(device.Saw("baud: 38400"))
+                Assert.Equal(38400, form.AxMSCom.BaudRate)
+                Assert.Equal(256S, Module1.BufferSize)
+            End Sub)
         End Using
     End Sub
 
@@ -155,19 +125,13 @@ Public Class UpgradeTests
     Public Sub BootModeReceiveSavesTheMemory()
         Using device As New StandIn("-code", "0x21")
             Dim saved As String = Path.Combine(device.Folder, "memory.bin")
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Connect(form, device)
-                           Assert.True(form.mnuReceiveFile.Enabled)
-                           Dim answers As Answers = Answer(FileName(saved))
-                           form.mnuReceiveFile.PerformClick()
-                           Assert.True(answers.Done())
-                           Assert.True(device.Saw("memory sent: 256 bytes"))
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+            WithDevice(device, Sub(form)
+                Assert.True(form.mnuReceiveFile.Enabled)
+                Dim answers As Answers = Answer(FileName(saved))
+                form.mnuReceiveFile.PerformClick()
+                Assert.True(answers.Done())
+                Assert.True(device.Saw("memory sent: 256 bytes"))
+            End Sub)
             Assert.Equal(Enumerable.Repeat(CByte(&HFF), 256).ToArray(), File.ReadAllBytes(saved))
         End Using
     End Sub
@@ -181,36 +145,31 @@ Public Class UpgradeTests
         Dim folder As String = Path.Combine(Path.GetTempPath(), "hex-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Try
-            UI.Run(Sub()
-                       Dim form As frmTerminal = StartProgram()
-                       Try
-                           Dim hex As String = Path.Combine(folder, "in.hex")
-                           Dim bin As String = Path.Combine(folder, "out.bin")
-                           Dim flashCmd As FieldInfo = GetType(frmTerminal).GetField("flash_cmd", BindingFlags.Instance Or BindingFlags.NonPublic)
+            WithProgram(Sub(form)
+                Dim hex As String = Path.Combine(folder, "in.hex")
+                Dim bin As String = Path.Combine(folder, "out.bin")
+                Dim flashCmd As FieldInfo = GetType(frmTerminal).GetField("flash_cmd", BindingFlags.Instance Or BindingFlags.NonPublic)
 
-                           ' A gap between records is padded with FF, and counts as FF in the sum.
-                           File.WriteAllText(hex, Record(0, 0, {&H41, &H42}) & Record(4, 0, {&H43}) & Record(0, 1, {}))
-                           File.WriteAllBytes(bin, {})
-                           Assert.True(CBool(CallHidden(form, "HexToBin", hex, bin)))
-                           Assert.Equal(New Byte() {&H41, &H42, &HFF, &HFF, &H43}, File.ReadAllBytes(bin))
-                           Assert.Equal(" 5 196 0", flashCmd.GetValue(form))
+                ' A gap between records is padded with FF, and counts as FF in the sum.
+                File.WriteAllText(hex, Record(0, 0, {&H41, &H42}) & Record(4, 0, {&H43}) & Record(0, 1, {}))
+                File.WriteAllBytes(bin, {})
+                Assert.True(CBool(CallHidden(form, "HexToBin", hex, bin)))
+                Assert.Equal(New Byte() {&H41, &H42, &HFF, &HFF, &H43}, File.ReadAllBytes(bin))
+                Assert.Equal(" 5 196 0", flashCmd.GetValue(form))
 
-                           ' A type 4 record sets the upper address of the records after it.
-                           File.WriteAllText(hex, Record(0, 4, {0, 1}) & Record(2, 0, {&H44}) & Record(0, 1, {}))
-                           File.WriteAllBytes(bin, {})
-                           Assert.True(CBool(CallHidden(form, "HexToBin", hex, bin)))
-                           Dim image() As Byte = File.ReadAllBytes(bin)
-                           Assert.Equal(&H10003, image.Length)
-                           Assert.Equal(CByte(&H44), image(&H10002))
+                ' A type 4 record sets the upper address of the records after it.
+                File.WriteAllText(hex, Record(0, 4, {0, 1}) & Record(2, 0, {&H44}) & Record(0, 1, {}))
+                File.WriteAllBytes(bin, {})
+                Assert.True(CBool(CallHidden(form, "HexToBin", hex, bin)))
+                Dim image() As Byte = File.ReadAllBytes(bin)
+                Assert.Equal(&H10003, image.Length)
+                Assert.Equal(CByte(&H44), image(&H10002))
 
-                           ' A record whose bytes do not sum to 0 stops the conversion.
-                           File.WriteAllText(hex, Record(0, 0, {&H41}).Replace(":01000000", ":01000001") & Record(0, 1, {}))
-                           File.WriteAllBytes(bin, {})
-                           Assert.False(CBool(CallHidden(form, "HexToBin", hex, bin)))
-                       Finally
-                           CloseProgram(form)
-                       End Try
-                   End Sub)
+                ' A record whose bytes do not sum to 0 stops the conversion.
+                File.WriteAllText(hex, Record(0, 0, {&H41}).Replace(":01000000", ":01000001") & Record(0, 1, {}))
+                File.WriteAllBytes(bin, {})
+                Assert.False(CBool(CallHidden(form, "HexToBin", hex, bin)))
+            End Sub)
         Finally
             Directory.Delete(folder, True)
         End Try
@@ -218,30 +177,25 @@ Public Class UpgradeTests
 
     <Fact>
     Public Sub VersionConflictAsksOnlyForTheSameOrAnOlderVersion()
-        UI.Run(Sub()
-                   Dim form As frmTerminal = StartProgram()
-                   Try
-                       Module1.VersionOld = "V305123"
-                       Dim seen As New List(Of String)
+        WithProgram(Sub(form)
+            Module1.VersionOld = "V305123"
+            Dim seen As New List(Of String)
 
-                       Module1.SendFileName = "V305123"
-                       Dim answers As Answers = Answer(Message("No", seen))
-                       Assert.True(CBool(CallHidden(form, "ver_conflit")))
-                       Assert.True(answers.Done())
+            Module1.SendFileName = "V305123"
+            Dim answers As Answers = Answer(Message("No", seen))
+            Assert.True(CBool(CallHidden(form, "ver_conflit")))
+            Assert.True(answers.Done())
 
-                       Module1.SendFileName = "V304000"
-                       answers = Answer(Message("Yes", seen))
-                       Assert.False(CBool(CallHidden(form, "ver_conflit")))
-                       Assert.True(answers.Done())
-                       Assert.Equal({"The MB already has this version. Install it again?", "The file holds an older version than the MB has. Install it anyway?"}, seen)
+            Module1.SendFileName = "V304000"
+            answers = Answer(Message("Yes", seen))
+            Assert.False(CBool(CallHidden(form, "ver_conflit")))
+            Assert.True(answers.Done())
+            Assert.Equal({"The MB already has this version. Install it again?", "The file holds an older version than the MB has. Install it anyway?"}, seen)
 
-                       Module1.SendFileName = "V309999"
-                       Assert.False(CBool(CallHidden(form, "ver_conflit")))
-                       Assert.Equal(2, seen.Count)
-                   Finally
-                       CloseProgram(form)
-                   End Try
-               End Sub)
+            Module1.SendFileName = "V309999"
+            Assert.False(CBool(CallHidden(form, "ver_conflit")))
+            Assert.Equal(2, seen.Count)
+        End Sub)
     End Sub
 
 End Class
