@@ -127,4 +127,27 @@ Public Class FileTests
         Module1.DevInfo(9) = 0
     End Sub
 
+    <Fact>
+    Public Sub MimicReceiveSavesWhatIsTypedOnTheDevice()
+        Using device As New StandIn()
+            Dim saved As String = Path.Combine(device.Folder, "mimic.txt")
+            Dim startSending As Func(Of Form, Boolean) = Message("OK")
+            WithProgram(Sub(form)
+                Dim answers As Answers = Answer(ChoosePort(device.Line))
+                form.mnuMimicConnect.PerformClick()
+                Assert.True(answers.Done())
+                ' Once the user is told to start sending on the device, the device sends.
+                answers = Answer(FileName(saved), Function(f)
+                                                      If Not startSending(f) Then Return False
+                                                      device.Type("sent from the mimic")
+                                                      Return True
+                                                  End Function)
+                form.mnuReceiveFile.PerformClick()
+                Assert.True(answers.Done())
+            End Sub)
+            ' The mimic's bytes are saved as they came, with the CR that ended the typed line.
+            Assert.Equal("sent from the mimic" & vbCr, File.ReadAllText(saved))
+        End Using
+    End Sub
+
 End Class
