@@ -33,6 +33,7 @@ Module Device
     Private Cancel As Boolean
     Private Storing As String
     Private Stored As MemoryStream
+    Private PaperText As New StringBuilder ' embossed text not yet appended to the paper file
     Private Command As StringBuilder
     Private Braces As Integer
     ' Boot mode: the device's answers are single state bytes.
@@ -40,6 +41,7 @@ Module Device
     Private Hardware As String = "P"
     Private Flashing As Integer = -1 ' bytes still to come of an image, -1 when none is coming
     Private FlashSum As Integer
+    Private Expected As Integer ' the sum that "flash <length> <sum> <ext>" announced
     Private TestFile As Boolean ' the test-file transfer: bytes until a second of silence
     Private Image As New MemoryStream
     Private LastByte As Date
@@ -137,8 +139,6 @@ Module Device
             If Storing Is Nothing Then FlushPaper()
         Loop
     End Sub
-
-    Private PaperText As New StringBuilder
 
     ''' <summary>One byte from the program: a brace opens or closes a command, anything else is data.</summary>
     Private Sub Take(ByVal b As Byte)
@@ -297,8 +297,6 @@ Module Device
                 Log("memory sent: " & Image.Length & " bytes")
         End Select
     End Sub
-
-    Private Expected As Integer
 
     ''' <summary>
     ''' vch NAME SERIAL H[lang]: the 7-character file name, the serial number, the hardware letter
