@@ -49,7 +49,7 @@ Friend Class frmPortProperty
 	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
 		If Combo1.Text <> CStr(frmTerminal.DefInstance.AxMSCom.BaudRate) Then
 			If Not set_mbBaud(Combo1.Text, frmTerminal.DefInstance.AxMSCom.Settings, 0) Then
-				MsgBox("The MB did not answer OK to " & Combo1.Text & " baud.", MsgBoxStyle.Exclamation)
+				MsgBox(LoadString(316) & Combo1.Text & ".", MsgBoxStyle.Exclamation)
 			End If
 		End If
 		BufferSize = CShort(Val(Text1.Text))

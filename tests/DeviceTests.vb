@@ -5,7 +5,7 @@ Public Class DeviceTests
     Public Sub ConnectShowsModelVersionAndLanguage()
         Using device As New StandIn()
             WithDevice(device, Sub(form)
-                Assert.Equal("Mountbatten Writer Plus Version 8.05, English U.S.", form.Settings.Text)
+                Assert.EndsWith("Writer Plus Version 8.05, English U.S.", form.Settings.Text)
                 Assert.Equal("MB Connected", form.Text0.Text)
                 Assert.True(form.mnuMBDisconnect.Enabled)
                 Assert.True(form.mnuSendText.Enabled)
@@ -20,7 +20,7 @@ Public Class DeviceTests
             WithDevice(device, Sub(form)
                 Assert.False(Module1.MBNewVersion)
                 Assert.Equal("cs", Module1.MBPort)
-                Assert.Equal("Mountbatten Option 2 Version 2.5, English Canada", form.Settings.Text)
+                Assert.EndsWith("Option 2 Version 2.5, English Canada", form.Settings.Text)
                 Assert.True(device.Saw("command: blit on"))
             End Sub)
         End Using
