@@ -41,7 +41,7 @@ Friend Class frmModel
 	' Asks to change the device's model from HVersion to the NVersion chosen in frmUpdate.
 	Private Sub frmModel_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		Me.Text = LoadString(151)
-		Label1.Text = "Change the model from " & EditionName(HVersion) & " to " & EditionName(NVersion) & "?"
+		Label1.Text = LoadString(317) & EditionName(HVersion) & LoadString(318) & EditionName(NVersion) & "?"
 		Command2.Text = LoadString(26)
 		NoChange = True
 	End Sub

@@ -50,6 +50,7 @@ Public Class UpgradeTests
     Public Sub UserOnlyModelChangeSendsVch1()
         Using device As New StandIn("-code", "0x2C")
             Dim seen As New List(Of String)
+            Dim question As String = Nothing
             WithDevice(device, Sub(form)
                 Assert.Equal("12345678", Module1.SerialOld)
                 Assert.Equal("P", Module1.HVersion)
@@ -57,7 +58,10 @@ Public Class UpgradeTests
                                                                         u.optFlow2.Checked = True
                                                                         u.Command1.PerformClick()
                                                                     End Sub),
-                                                OnForm(Of frmModel)(Sub(m) m.Command1.PerformClick()),
+                                                OnForm(Of frmModel)(Sub(m)
+                                                                        question = m.Label1.Text
+                                                                        m.Command1.PerformClick()
+                                                                    End Sub),
                                                 OnForm(Of SelLanguage)(Sub(l) l.Command1.PerformClick()),
                                                 Message("OK", seen))
                 form.mnuUpgradeMB.PerformClick()
@@ -65,6 +69,7 @@ Public Class UpgradeTests
             End Sub)
             Assert.True(device.Saw("vch1: V305123 12345678 W 1"))
             Assert.True(device.Saw("model: W"))
+            Assert.Equal("Change the model from Writer Plus to Writer?", question)
             Assert.Equal("The model has been changed. Switch the MB off and on, then connect again.", seen.Single())
         End Using
     End Sub
