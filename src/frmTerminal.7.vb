@@ -135,8 +135,7 @@ GETFILE:
                 Exit Sub
             End If
 
-            ' The name is upper-cased, so the name later placed in the vch command is upper case
-            ' too; the path itself keeps its case for the file system.
+            ' The path keeps its case for the file system.
             Temp = OpenLog.FileName
 
             ' Dir returns an empty string for a missing file, so ret is 0. An invalid path shows
@@ -151,6 +150,8 @@ GETFILE:
                 Exit Sub
             End If
 
+            ' The name is upper-cased, so the name later placed in the vch command is upper case
+            ' too.
             SendFileName = UCase(Temp)
 
             'fix file name
