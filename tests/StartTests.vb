@@ -56,14 +56,13 @@ Public Class StartTests
 
     <Fact>
     Public Sub ExitWritesTheSettings()
-        Dim ini As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "WelriNex", "WelriNex.ini")
         UI.Run(Sub()
                    Dim form As frmTerminal = StartProgram()
                    form.AxMSCom.PortName = "/dev/ttyS7"
                    form.mnuFileExit.PerformClick()
                    Assert.True(form.IsDisposed)
                End Sub)
-        Assert.Equal("""1, 1, s1,/dev/ttyS7, " & Module1.FileDir & """", File.ReadAllText(ini).Trim())
+        Assert.Equal("""1, 1, s1,/dev/ttyS7, " & Module1.FileDir & """", File.ReadAllText(Ini).Trim())
     End Sub
 
 End Class

@@ -11,6 +11,8 @@ Friend Module UI
     Private ReadOnly work As New BlockingCollection(Of Action)
     Private ReadOnly worker As Thread = StartWorker()
     Private Const Hidden As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+    ''' <summary>The settings file that Exit writes.</summary>
+    Friend ReadOnly Ini As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "WelriNex", "WelriNex.ini")
 
     Private Function StartWorker() As Thread
         Dim t As New Thread(Sub()
@@ -48,8 +50,7 @@ Friend Module UI
     Function StartProgram(Optional ByVal freshSettings As Boolean = True) As frmTerminal
         If freshSettings Then
             ' Each test starts from a first start: no WelriNex.ini, nothing in the registry.
-            Dim ini As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "WelriNex", "WelriNex.ini")
-            If File.Exists(ini) Then File.Delete(ini)
+            If File.Exists(Ini) Then File.Delete(Ini)
             Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\MB-Comm", False)
         End If
         Dim starting As FieldInfo = GetType(frmTerminal).GetField("m_InitializingDefInstance", BindingFlags.Static Or BindingFlags.NonPublic)
