@@ -261,7 +261,7 @@ Partial Friend Class frmTerminal
 
 #Region "Connect to MB"
     Private Function COMSettings() As String
-        COMSettings = String.Format("{0},n,8,1", AxMSCom.BaudRate)
+        COMSettings = AxMSCom.Settings
     End Function
 
     Private Sub Baud_try()

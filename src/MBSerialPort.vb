@@ -36,9 +36,8 @@ Public Class MBSerialPort
 
     Public Property Settings() As System.String
         Get
-            ' Always reports no parity, 8 data bits and 1 stop bit, whatever the port is actually
-            ' set to.
-            Return String.Format("{0},n,8,1", BaudRate)
+            ' Reports the port's own framing, e.g. "38400,e,7,1"; 1.5 stop bits read "1.5".
+            Return String.Format("{0},{1},{2},{3}", BaudRate, Mid("noems", Parity + 1, 1), DataBits, If(StopBits = IO.Ports.StopBits.OnePointFive, "1.5", CStr(CInt(StopBits))))
         End Get
         Set(ByVal Value As System.String)
             ' Example: BaudRate,Parity,DatBits,StopBits  using the available values from List.Of.Ports definitions
@@ -46,7 +45,11 @@ Public Class MBSerialPort
             Dim sPort As System.Array = Value.Split(",")
             ' comma for port-parameters
             BaudRate = Convert.ToInt32(sPort(0))
-            ' Only the first field is applied; an open port is closed and reopened with it.
+            ' The parity letter n, o, e, m or s, then the data bits and the stop bits (1, 1.5 or 2).
+            Parity = InStr("noems", LCase(sPort(1))) - 1
+            DataBits = Convert.ToInt32(sPort(2))
+            StopBits = If(sPort(3) = "1.5", IO.Ports.StopBits.OnePointFive, Convert.ToInt32(sPort(3)))
+            ' An open port is closed and reopened with them.
             If Me.IsOpen Then
                 Me.Close()
                 Me.Open()

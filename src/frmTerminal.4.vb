@@ -127,6 +127,8 @@ Partial Friend Class frmTerminal
         End If
         Flow = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\MB-Comm\SerialPort", "Handshaking", "")
         If Flow <> "" Then
+            ' The stored number is the Handshake value: 0 none, 1 XOn/XOff, 2 RTS, 3 RTS and XOn/XOff.
+            AxMSCom.Handshake = CInt(Flow)
             If Err.Number Then
                 MsgBox(ErrorToString, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly + MsgBoxStyle.DefaultButton1)
                 Exit Sub

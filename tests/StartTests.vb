@@ -21,6 +21,30 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub StartAppliesTheStoredPortSettings()
+        UI.Run(Sub()
+                   Registry.CurrentUser.DeleteSubKeyTree("Software\MB-Comm", False)
+                   Registry.SetValue("HKEY_CURRENT_USER\Software\MB-Comm\SerialPort", "Settings", "38400,e,7,2")
+                   Registry.SetValue("HKEY_CURRENT_USER\Software\MB-Comm\SerialPort", "Handshaking", "2")
+                   ' No error from earlier in the load is shown as a port settings error.
+                   Dim seen As New List(Of String)
+                   Dim answers As Answers = Answer(Message("OK", seen))
+                   Dim form As frmTerminal = StartProgram(False)
+                   answers.Done()
+                   Try
+                       Assert.Empty(seen)
+                       Assert.Equal(IO.Ports.Parity.Even, form.AxMSCom.Parity)
+                       Assert.Equal(7, form.AxMSCom.DataBits)
+                       Assert.Equal(IO.Ports.StopBits.Two, form.AxMSCom.StopBits)
+                       Assert.Equal(IO.Ports.Handshake.RequestToSend, form.AxMSCom.Handshake)
+                       Assert.Equal("38400,e,7,2", form.AxMSCom.Settings)
+                   Finally
+                       CloseProgram(form)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ChosenLanguageReloadsTheTextsAndIsStored()
         Dim folder As String = Path.Combine(Here, "Languages", "1031")
         Directory.CreateDirectory(folder)
