@@ -244,7 +244,9 @@ NextPort:
             imgConnected_Click(imgConnected(1), New System.EventArgs())
             Exit Sub
         End If
-        ' Echo is cleared before probing so that the probe is not echoed.
+        ' Echo is cleared before probing so that the probe is not echoed; mimic disconnect sets
+        ' it back from OldEcho.
+        OldEcho = Echo
         Echo = False
         If mimic_connected() = False Then
             ' DirRet of 0 means the user cancelled one of the dialogs, so no failure message is
@@ -267,7 +269,6 @@ NextPort:
             mimicOn = True
 
             'Disable the Set Port Settings from Terminal Mode
-            OldEcho = Echo
             Text0.Visible = False
             Frame1(0).Visible = False
             txtTerm.ReadOnly = False

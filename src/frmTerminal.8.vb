@@ -60,6 +60,8 @@ Partial Friend Class frmTerminal
                 GoTo Nxt0
             End If
         Else
+            ' The log below gets this chunk as it came, not what an earlier call left.
+            ShowData_Buf = Data
             GoTo VS_NEXT1
         End If
 
@@ -242,7 +244,9 @@ VS_NEXT1:
             'write the received data to the log file
             ShowData_Pos = 2
             ' ShowData_Pos starts at 2, the value of vbCancel, so one successful write leaves the
-            ' loop. After an error, any reply except Cancel retries the write.
+            ' loop. After an error, any reply except Cancel retries the write. The write's errors
+            ' are read here, not at VS_ERROR.
+            On Error Resume Next
             Do
                 Err.Clear()
                 back_screen_string(ShowData_Buf)
@@ -254,7 +258,8 @@ VS_NEXT1:
                         mnuCloseLog_Click()
                     End If
                 End If
-            Loop Until ShowData_Pos = vbCancel
+            Loop Until ShowData_Pos = vbCancel Or Err.Number = 0
+            On Error GoTo VS_ERROR
         End If
         If Not MemFlash Then
             ' After 5 seconds with no data, Timer4_Tick ends the display and re-enables the menus.
@@ -350,8 +355,7 @@ VS_ERROR:
                     If KorCount > 0 Then
                         KorCount -= 1
                     Else
-                        'number of bytes to be read
-                        ReadLen = BuffData.GetLength(0)
+                        ' ReadLen still holds the number of bytes read.
                         ReadIndex = 0
                         ' While Timer2 runs, KeyPress and KeyUp send nothing, so these injected
                         ' keystrokes are not sent back to the device.

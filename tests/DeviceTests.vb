@@ -79,6 +79,8 @@ Public Class DeviceTests
     Public Sub MimicShowsTextTypedOnTheDevice()
         Using device As New StandIn()
             WithProgram(Sub(form)
+                ' Echo as a device connection leaves it; mimic disconnect gives it back.
+                Module1.Echo = True
                 Dim answers As Answers = Answer(ChoosePort(device.Line))
                 form.mnuMimicConnect.PerformClick()
                 Assert.True(answers.Done())
@@ -91,6 +93,30 @@ Public Class DeviceTests
                 Assert.True(answers.Done())
                 Assert.False(Module1.mimicOn)
                 Assert.False(form.AxMSCom.IsOpen)
+                Assert.True(Module1.Echo)
+            End Sub)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MimicTestModeTypesOnlyWhatCame()
+        Using device As New StandIn()
+            WithProgram(Sub(form)
+                ' With this language, mimic mode types what the MB sends as keys (TestVer 1).
+                Module1.ValidLanguage = Languages.Arabic
+                Try
+                    Dim answers As Answers = Answer(ChoosePort(device.Line))
+                    form.mnuMimicConnect.PerformClick()
+                    Assert.True(answers.Done())
+                    Assert.Equal(1, Module1.TestVer)
+                    Module1.test2_str = ""
+                    device.Type("ab")
+                    Assert.True(WaitFor(Function() Module1.test2_str.Contains(vbCr)))
+                    Assert.Equal("ab" & vbCr, Module1.test2_str)
+                Finally
+                    Module1.ValidLanguage = 0
+                    Module1.TestVer = 0
+                End Try
             End Sub)
         End Using
     End Sub
