@@ -567,10 +567,10 @@ Partial Friend Class frmTerminal
                                 ' Extended values of 16 or more are split: the first such value
                                 ' stores ext_add / 16 in addstrlen, and only the low 4 bits stay
                                 ' in the address. For example, 0x20 gives addstrlen 2 and ext_add
-                                ' 0.
+                                ' 0, and 0x18 gives addstrlen 1 and ext_add 8.
                                 If ext_add >= 16 Then
                                     If addstrlen = 0 Then
-                                        addstrlen = ext_add / 16
+                                        addstrlen = ext_add \ 16
                                     End If
                                     ext_add = ext_add Mod 16
                                 End If
@@ -683,7 +683,7 @@ Partial Friend Class frmTerminal
         Dim outfile As FileStream
         Dim textfile As FileStream
 
-        p = CLng(last_percent = 0)
+        p = 0
         startadd = &H0S
 
         outfile = New FileStream(outfilename, FileMode.Open)
@@ -716,6 +716,7 @@ Partial Friend Class frmTerminal
         lastByte = &HFFS
         Dim files As Integer
         files = filelen \ 12
+        Try
         ' VB treats an empty string as equal to vbNullString, so the loop stops at end of file or
         ' at the first blank line.
         Do While line <> vbNullString
@@ -742,7 +743,7 @@ Partial Friend Class frmTerminal
                 low_add = (CInt(bytes(4)) << 8) + bytes(5)
                 If low_add >= 16 Then
                     If data_low_add = 0 Then
-                        data_low_add = xdata_count / 16
+                        data_low_add = low_add \ 16
                     End If
                     low_add = low_add Mod 16
                 End If
@@ -778,11 +779,16 @@ Partial Friend Class frmTerminal
 
             line = readLine.ReadLine
         Loop
+        Catch ex As Exception
+            ' A line of other than hex pairs, or a record too short for its fields, ends the
+            ' conversion as a bad checksum does.
+            reachEnd = True
+        End Try
         readLine.Close()
         If reachEnd = True Then
             CancelSend = True
         End If
-        frmCancelSend.DefInstance.Label3.Text = Str(SCount)
+        frmCancelSend.DefInstance.Label3.Text = Str(p)
         Application.DoEvents()
         frmCancelSend.DefInstance.Close()
         If CancelSend = True Then
@@ -814,8 +820,9 @@ Partial Friend Class frmTerminal
     ''' <returns>true if an conflit found.</returns>
     ''' <remarks></remarks>
     Private Function ver_conflit() As Boolean
-        ' Compares characters 2-3 and 6-7 as strings, so the fields must be two-digit and
-        ' zero-padded for "09" < "10" to hold. Returns True only when the user answers No.
+        ' Compares characters 2-3, then 6-7 where those are equal, as strings, so the fields must
+        ' be two-digit and zero-padded for "09" < "10" to hold. Returns True only when the user
+        ' answers No.
         ver_conflit = False
         If ((Mid(SendFileName, 2, 2) = Mid(VersionOld, 2, 2)) And _
             (Mid(SendFileName, 6, 2) = Mid(VersionOld, 6, 2))) Then
@@ -824,7 +831,7 @@ Partial Friend Class frmTerminal
                 ver_conflit = True
             End If
         ElseIf ((Mid(SendFileName, 2, 2) < Mid(VersionOld, 2, 2)) Or _
-            (Mid(SendFileName, 6, 2) < Mid(VersionOld, 6, 2))) Then
+            ((Mid(SendFileName, 2, 2) = Mid(VersionOld, 2, 2)) And (Mid(SendFileName, 6, 2) < Mid(VersionOld, 6, 2)))) Then
             ret = MsgBox(LoadString(291), MsgBoxStyle.YesNo + MsgBoxStyle.Question, LoadString(285))
             If ret = MsgBoxResult.No Then
                 ver_conflit = True

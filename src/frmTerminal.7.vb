@@ -42,7 +42,7 @@ Partial Friend Class frmTerminal
         flash_wait = 0
 
         ' This creates an empty file that receives the HexToBin output. LAB5 deletes it if it
-        ' still exists.
+        ' still exists, and so do the exits before the file is sent.
         cFile = IO.Path.GetTempFileName
 
         If BootVersion Then
@@ -79,11 +79,11 @@ Partial Friend Class frmTerminal
                     Dim H As String
                     H = HVersion
                     frmLineSpace1.ShowDialog()
-                    frmLineSpace1 = Nothing
+                    frmLineSpace1.Dispose()
                     If NoChange = False Then
                         If H <> NVersion Then
                             ExtSList.ShowDialog()
-                            ExtSList = Nothing
+                            ExtSList.Dispose()
                             If NoChange = False And ModelUpdate = True Then
                                 SendFileName = VersionOld
                                 ' This jump skips the file picker, so hSend is not opened in this
@@ -100,6 +100,7 @@ Partial Friend Class frmTerminal
 
                 ' NoChange set by the dialogs ends the run before any file is chosen.
                 If NoChange = True Then
+                    IO.File.Delete(cFile)
                     Exit Sub
                 End If
 
@@ -132,6 +133,7 @@ GETFILE:
                     mnuSendText.Enabled = True
                     tbrToolbar.Buttons.Item("TransmitTextFile").Enabled = True
                 End If
+                IO.File.Delete(cFile)
                 Exit Sub
             End If
 
@@ -147,6 +149,7 @@ GETFILE:
                     mnuSendText.Enabled = True
                     tbrToolbar.Buttons.Item("TransmitTextFile").Enabled = True
                 End If
+                IO.File.Delete(cFile)
                 Exit Sub
             End If
 
@@ -240,6 +243,7 @@ GETFILE:
                     ReDim ct(0)
                     ct(0) = hSend
                     FileClose(ct)
+                    IO.File.Delete(cFile)
                     Exit Sub
                 End If
             End If
@@ -255,6 +259,7 @@ RETFROMLIST:
                     ReDim ct(0)
                     ct(0) = hSend
                     FileClose(ct)
+                    IO.File.Delete(cFile)
                     Exit Sub
                 End If
             End If
@@ -283,11 +288,16 @@ RETFROMLIST:
             End If
             BootIgnored = False
 
-            ' There is no timeout. The loop ends only when flash_wait, changed outside this method
-            ' while DoEvents runs, reaches 4 or more. A value of 5 is then treated as rejection.
-            Do While flash_wait < 4
+            ' The loop ends when flash_wait, changed outside this method while DoEvents runs,
+            ' reaches 4 or more, or after 5000 ms with no answer, which LAB5 reports as a failure.
+            ' A value of 5 is treated as rejection.
+            Timer3.Enabled = False
+            Timer3.Interval = 5000
+            Timer3.Enabled = True
+            Do While flash_wait < 4 And Timer3.Enabled
                 System.Windows.Forms.Application.DoEvents()
             Loop
+            If flash_wait < 4 Then GoTo LAB5
 
             If (flash_wait = 5) Then
                 If ModelUpdate = False Then
@@ -296,11 +306,13 @@ RETFROMLIST:
                     FileClose(ct)
                 End If
                 MsgBox(LoadString(292) + Microsoft.VisualBasic.Chr(13) + Microsoft.VisualBasic.Chr(10) + LoadString(293), MsgBoxStyle.Exclamation)
+                IO.File.Delete(cFile)
                 Exit Sub
             End If
 
             If user_only = True And ModelUpdate = True Then
                 MsgBox(LoadString(294), MsgBoxStyle.Exclamation)
+                IO.File.Delete(cFile)
                 Exit Sub
             End If
         End If
@@ -450,27 +462,35 @@ NEXT_ONE:
         If BootVersion = True Then
             If TestVer = 0 Then
                 Cursor.Current = Cursors.WaitCursor
-                ' The firmware path waits for flash_wait 2, sends "flash" with flash_cmd, then
-                ' waits for 3 or a cancel.
-                Do While flash_wait < 2
+                ' The firmware path waits up to 5000 ms for flash_wait 2, sends "flash" with
+                ' flash_cmd, then waits up to 30000 ms for 3 or a cancel. A wait that runs out ends
+                ' at LAB5, which reports the failure.
+                Timer3.Enabled = False
+                Timer3.Interval = 5000
+                Timer3.Enabled = True
+                Do While flash_wait < 2 And Timer3.Enabled
                     System.Windows.Forms.Application.DoEvents()
                 Loop
                 Cursor.Current = Cursors.Default
 
-                If Abort Then GoTo LAB5
+                If Abort Or flash_wait < 2 Then GoTo LAB5
 
                 frmCancelSend.DefInstance.Command1.Visible = False
                 BootIgnored = True
                 SendCommand2(StartCmd & "flash" & flash_cmd & EndCmd, 1000, True)
                 BootIgnored = False
 
-                Do While (flash_wait < 3) And CancelSend = False
+                Timer3.Enabled = False
+                Timer3.Interval = 30000
+                Timer3.Enabled = True
+                Do While (flash_wait < 3) And CancelSend = False And Timer3.Enabled
                     System.Windows.Forms.Application.DoEvents()
                 Loop
                 If CancelSend = True Then
                     flash_wait = 0
                     GoTo LAB5
                 End If
+                If flash_wait < 3 Then GoTo LAB5
                 frmCancelSend.DefInstance.Label2.Text = LoadString(300)
                 ' Count becomes startadd, so chunk trimming ends exactly at startadd.
                 Count = startadd

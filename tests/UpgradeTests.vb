@@ -47,6 +47,25 @@ Public Class UpgradeTests
     End Sub
 
     <Fact>
+    Public Sub UpgradeEndsWhenTheFileCannotBeConverted()
+        Using device As New StandIn("-code", "0x21")
+            ' A record whose bytes do not sum to 0: the conversion fails while the program waits
+            ' for the MB's answer to flash.
+            Dim hex As String = Path.Combine(device.Folder, "mb80600.hex")
+            File.WriteAllText(hex, Record(0, 0, {&H41}).Replace(":01000000", ":01000001") & Record(0, 1, {}))
+            WithDevice(device, Sub(form)
+                Dim answers As Answers = Answer(OnForm(Of PagingSet)(Sub(p)
+                                                                        p.Text3.Text = "12345678"
+                                                                        p.Command1.PerformClick()
+                                                                    End Sub), FileName(hex))
+                form.mnuUpgradeMB.PerformClick()
+                Assert.True(answers.Done())
+            End Sub)
+            Assert.False(File.Exists(Path.Combine(device.Folder, "image.bin")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UserOnlyModelChangeSendsVch1()
         Using device As New StandIn("-code", "0x2C")
             Dim seen As New List(Of String)
@@ -88,6 +107,33 @@ Public Class UpgradeTests
             Assert.Equal(Data, Flashed(device))
             Assert.Equal("The MB software has been upgraded.", seen.Single())
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub UpgradeEndsWhenTheMBFallsSilent()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "hex-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Dim hex As String = WriteHex(folder, "v309999.hex")
+        Dim device As New StandIn("-code", "0x22", "-version", "V30512312345678L1")
+        Dim seen As New List(Of String)
+        Try
+            UI.Run(Sub()
+                       Dim form As frmTerminal = StartProgram()
+                       Connect(form, device)
+                       ' The MB is switched off before the version check is sent. The port's own
+                       ' errors for the dead line, up to the program's closing, are answered too.
+                       Dim answers As Answers = Answer({OnForm(Of lineSpace)(Sub(l)
+                                                                                device.Dispose()
+                                                                                l.Command1.PerformClick()
+                                                                            End Sub), FileName(hex)}.Concat(Enumerable.Repeat(Message("OK", seen), 12)).ToArray())
+                       form.mnuUpgradeMB.PerformClick()
+                       CloseProgram(form)
+                       answers.Done()
+                   End Sub)
+            Assert.Contains(seen, Function(m) m.StartsWith("The upgrade failed."))
+        Finally
+            Directory.Delete(folder, True)
+        End Try
     End Sub
 
     <Fact>
@@ -169,6 +215,14 @@ Public Class UpgradeTests
                 Dim image() As Byte = File.ReadAllBytes(bin)
                 Assert.Equal(&H10003, image.Length)
                 Assert.Equal(CByte(&H44), image(&H10002))
+
+                ' An upper address of 16 or more keeps its low digit; the rest, 0x18 \ 16, is the
+                ' flash command's last field.
+                File.WriteAllText(hex, Record(0, 4, {0, &H18}) & Record(2, 0, {&H44}) & Record(0, 1, {}))
+                File.WriteAllBytes(bin, {})
+                Assert.True(CBool(CallHidden(form, "HexToBin", hex, bin)))
+                Assert.Equal(&H80003, New FileInfo(bin).Length)
+                Assert.EndsWith(" 1", CStr(flashCmd.GetValue(form)))
 
                 ' A record whose bytes do not sum to 0 stops the conversion.
                 File.WriteAllText(hex, Record(0, 0, {&H41}).Replace(":01000000", ":01000001") & Record(0, 1, {}))
