@@ -544,9 +544,15 @@ Partial Friend Class frmTerminal
         Else
             HelpFile = String.Format("{0}\Languages\{1}\WelriNexHelp.hlp", VB6.GetPath, InterfaceLanguage)
             If File.Exists(HelpFile) Then
-                Tmp = String.Format("{0}\winhlp32.exe {1}", VB6.GetPath, HelpFile)
-                ' Shell is called with Wait set to True, so this blocks until winhlp32 exits.
-                retPID = Shell(Tmp, AppWinStyle.NormalFocus, True)
+                ' Both paths are quoted, as either may hold spaces.
+                Tmp = String.Format("""{0}\winhlp32.exe"" ""{1}""", VB6.GetPath, HelpFile)
+                ' Shell is called with Wait set to True, so this blocks until winhlp32 exits. When
+                ' winhlp32 cannot be started, the English compiled help is opened instead.
+                Try
+                    retPID = Shell(Tmp, AppWinStyle.NormalFocus, True)
+                Catch
+                    LaunchNewHelpFile(1033)
+                End Try
             Else
                 LaunchNewHelpFile(1033)
             End If

@@ -329,7 +329,7 @@ Module Module1
 
 	''' <summary>
 	''' DoDir is set before sending so that SendCommand3 waits in Timer4 steps. Each CR LF line goes
-	''' into DirTxt, which holds indices 0 to 100.
+	''' into DirTxt, which holds indices 0 to 100 and grows for a longer listing.
 	''' </summary>
 	Sub DirCmd()
 		DoDir = True
@@ -422,6 +422,7 @@ RESCAN:
                         ind = ind + 1
                     End While
                 End If
+				If DirLen > UBound(DirTxt) Then ReDim Preserve DirTxt(DirLen)
 				DirTxt(DirLen) = tmp
 				DirLen = DirLen + 1
 			Else
@@ -1069,7 +1070,9 @@ RESCAN:
                     i = InStr(i + 1, TmpStr, vbCr)
                     If i Then
                         ' Each routing line fills one channel: on or off into DevInfo(tdex), back
-                        ' into tdex + 5 and forward into tdex + 10.
+                        ' into tdex + 5 and forward into tdex + 10, which are off unless named.
+                        DevInfo(tdex + 5) = 0
+                        DevInfo(tdex + 10) = 0
                         While delta < i
                             If Mid(TmpStr, delta, 2) = "ON" Then
                                 DevInfo(tdex) = 1

@@ -572,7 +572,7 @@ Partial Friend Class frmTerminal
     ''' 0, 3) leaves a 3-byte file of zeros, and a size of 0 leaves an empty file.
     ''' </summary>
     Public Sub FillFile(ByVal path As String, ByVal value As Byte, ByVal size As Integer)
-        Dim FileC As New IO.FileStream(path, IO.FileMode.Create) 'Create File
+        Using FileC As New IO.FileStream(path, IO.FileMode.Create) 'Create File
         Dim binWriter As New IO.BinaryWriter(FileC)
         ' Counts size down by one per byte written, so the loop ends only when it reaches exactly
         ' 0.
@@ -580,8 +580,8 @@ Partial Friend Class frmTerminal
             binWriter.Write(value)
             size = size - 1
         Loop
-        ' Closing the stream flushes the written bytes to disk. The writer is not closed
-        ' separately.
-        FileC.Close()
+        ' Closing the stream at End Using, also when a write fails, flushes the written bytes to
+        ' disk. The writer is not closed separately.
+        End Using
     End Sub
 End Class
