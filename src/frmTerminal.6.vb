@@ -709,7 +709,7 @@ Partial Friend Class frmTerminal
         line = readLine.ReadLine
         reachEnd = False
         count = 0
-        Dim low_add, xdata_count, data_low_add, last_add As Integer
+        Dim low_add, data_low_add, last_add As Integer
         Dim end_add As Long
         Dim size As Integer
         size = 0
