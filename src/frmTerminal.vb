@@ -153,6 +153,11 @@ Partial Friend Class frmTerminal
     Public WithEvents Bar3 As System.Windows.Forms.MenuItem
     Public WithEvents mnuFileExit As System.Windows.Forms.MenuItem
     Public WithEvents mnuFile As System.Windows.Forms.MenuItem
+    Public WithEvents Bar4 As System.Windows.Forms.MenuItem
+    Public WithEvents mnuMountBatten As System.Windows.Forms.MenuItem
+    Public WithEvents mnuHelpAbout As System.Windows.Forms.MenuItem
+    Public WithEvents mnuHelp As System.Windows.Forms.MenuItem
+    Protected WithEvents Status As System.Windows.Forms.StatusBarPanel
     Public MainMenu1 As System.Windows.Forms.MainMenu
     Friend WithEvents txtTerm As System.Windows.Forms.RichTextBox
     Friend WithEvents Settings As System.Windows.Forms.StatusBarPanel
