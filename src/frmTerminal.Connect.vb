@@ -12,8 +12,6 @@ Partial Friend Class frmTerminal
 #Region "Declarations"
     Inherits System.Windows.Forms.Form
 
-    Dim f As Short
-
     Public WithEvents mnuMBConnect As System.Windows.Forms.MenuItem
     Public WithEvents mnuMBDisconnect As System.Windows.Forms.MenuItem
     Public WithEvents mnuMimicConnect As System.Windows.Forms.MenuItem
@@ -240,9 +238,7 @@ Partial Friend Class frmTerminal
             ' dialog turns the embosser back on, and 2 marks it off in the UI.
             If MBNewVersion = False And embOff = False Then
                 If DirRet = 0 Then
-                    Dim Tmp As String
-                    Tmp = StartCmd & "em on" & EndCmd
-                    SendCommand2(Tmp, 0, False)
+                    SendCommand2(StartCmd & "em on" & EndCmd, 0, False)
                 ElseIf DirRet = 2 Then
                     Text1.Enabled = True
                     Text1.Text = LoadString(110)
@@ -518,7 +514,7 @@ Partial Friend Class frmTerminal
 
         If File.Exists(HelpFile) Then
             Try
-                Dim proc As Process = Process.Start(HelpFile)
+                Process.Start(HelpFile)
                 Return True
             Catch
                 Return False
@@ -531,7 +527,6 @@ Partial Friend Class frmTerminal
 
     Public Sub mnuHelpTopics_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuHelpTopics.Click
 
-        Dim retPID As Integer
         Dim ctrl As Boolean
         Dim HelpFile As String
         Dim Tmp As String
@@ -549,7 +544,7 @@ Partial Friend Class frmTerminal
                 ' Shell is called with Wait set to True, so this blocks until winhlp32 exits. When
                 ' winhlp32 cannot be started, the English compiled help is opened instead.
                 Try
-                    retPID = Shell(Tmp, AppWinStyle.NormalFocus, True)
+                    Shell(Tmp, AppWinStyle.NormalFocus, True)
                 Catch
                     LaunchNewHelpFile(1033)
                 End Try
@@ -582,7 +577,7 @@ Partial Friend Class frmTerminal
         If DirRet = 0 Then
             Exit Sub
         End If
-        DirRet = False
+        DirRet = 0
         MBOpen = True
         If MBOpen Then
             devConnection()
@@ -631,7 +626,7 @@ Partial Friend Class frmTerminal
                     SendCommand3(StartCmd & "nw on" & EndCmd, 0, False)
                 End If
 
-                Dim Tmp As String, Tmp2 As String
+                Dim Tmp As String
 
                 If offset = 18000 Then
                     Me.Text = LoadString(121)
@@ -723,8 +718,7 @@ Partial Friend Class frmTerminal
                     tbrToolbar.Buttons("SaveFile").Visible = True
                     Tmp = comRout()
                     ' After the routing text is read, the port command is sent with "off".
-                    Tmp2 = StartCmd & MBPort & " off" & EndCmd
-                    SendCommand3(Tmp2, 0, False)
+                    SendCommand3(StartCmd & MBPort & " off" & EndCmd, 0, False)
                 End If    'ifBoot&Mb3
                 Settings.Text = Tmp
                 Settings.ToolTipText = LoadString(88)

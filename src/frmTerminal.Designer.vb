@@ -2,8 +2,6 @@ Option Explicit On
 Partial Friend Class frmTerminal
     Inherits System.Windows.Forms.Form
 
-    Private a As Short
-
     'Je kunt geen gebruik maken van Me in de procedure voor het maken van instanties.
     '  Windows Form Designer kan deze procedure wijzigen
     '  Aanpassingen in de code die aangebracht worden via de code-editor

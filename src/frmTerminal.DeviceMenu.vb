@@ -1,13 +1,8 @@
 Imports Microsoft.VisualBasic.Compatibility
 Partial Friend Class frmTerminal
 	Inherits System.Windows.Forms.Form
-	'__________ BEGIN VARIABLES ______________________________
-	'__________ END VARIABLES ______________________________
 
     Private Sub do_mbDisconnect()
-        Dim cmd As String
-        Dim delay As Short
-        Dim user_only As Boolean
 
         ' Newer firmware needs only two commands, and the second one waits 1000 before sending.
         ' Older firmware gets four commands with no delay.
@@ -15,34 +10,14 @@ Partial Friend Class frmTerminal
             If BootVersion Then
                 BootVersion = False
             End If
-            ' The local user_only hides the module variable, so the module-level flag must be
-            ' named through Module1.
-            Module1.user_only = False
-            cmd = StartCmd + "nw off" + EndCmd
-            delay = 0
             user_only = False
-            SendCommand2(cmd, delay, user_only)
-            cmd = StartCmd + "pc " + MBPort + " off" + EndCmd
-            delay = 1000
-            user_only = True
-            SendCommand2(cmd, delay, user_only)
+            SendCommand2(StartCmd + "nw off" + EndCmd, 0, False)
+            SendCommand2(StartCmd + "pc " + MBPort + " off" + EndCmd, 1000, True)
         Else
-            cmd = StartCmd + MBPort + " off" + EndCmd
-            delay = 0
-            user_only = False
-            SendCommand2(cmd, delay, user_only)
-            cmd = StartCmd + "em on" + EndCmd
-            delay = 0
-            user_only = False
-            SendCommand2(cmd, delay, user_only)
-            cmd = StartCmd + "nw off" + EndCmd
-            delay = 0
-            user_only = False
-            SendCommand2(cmd, delay, user_only)
-            cmd = StartCmd + "pc off" + EndCmd
-            delay = 0
-            user_only = False
-            SendCommand2(cmd, delay, user_only)
+            SendCommand2(StartCmd + MBPort + " off" + EndCmd, 0, False)
+            SendCommand2(StartCmd + "em on" + EndCmd, 0, False)
+            SendCommand2(StartCmd + "nw off" + EndCmd, 0, False)
+            SendCommand2(StartCmd + "pc off" + EndCmd, 0, False)
         End If
 
         mnuMBConnect.Enabled = True
@@ -110,7 +85,7 @@ Partial Friend Class frmTerminal
         ' The prompt to save appears only when the screen has content that has not been saved and
         ' no boot version is running.
         If mnuClearScreen.Enabled = True And BootVersion = False And ScreenSaved = False Then
-            Dim Response As Short = MsgBox(LoadString(178), CType(MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore, MsgBoxStyle), LoadString(137))
+            Dim Response As Short = MsgBox(LoadString(178), MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore, LoadString(137))
             If Response = MsgBoxResult.Cancel Then Exit Sub
             If Response = MsgBoxResult.Yes Then
                 mnuSaveScreen_Click(mnuSaveScreen, New System.EventArgs())
@@ -152,9 +127,6 @@ Partial Friend Class frmTerminal
     End Sub
 
     Public Sub mnuMBMemory_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuMBMemory.Click
-        Dim cmd As String
-        Dim delay As Short
-        Dim user_only As Boolean
 
         ' MBManagement is True only for the length of the directory call, and it is cleared right
         ' after.
@@ -164,10 +136,7 @@ Partial Friend Class frmTerminal
 
         ' With Echo on, the device's port output is turned off again after the directory view.
         If Echo = True Then
-            cmd = StartCmd + MBPort + " off" + EndCmd
-            delay = 0
-            user_only = False
-            SendCommand3(cmd, delay, user_only)
+            SendCommand3(StartCmd + MBPort + " off" + EndCmd, 0, False)
         End If
 
         txtTerm.Focus()
@@ -252,7 +221,7 @@ NextPort:
             ' DirRet of 0 means the user cancelled one of the dialogs, so no failure message is
             ' shown.
             If DirRet = 0 Then Exit Sub
-            ret = MsgBox(LoadString(184), CType(MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, MsgBoxStyle), LoadString(139))
+            ret = MsgBox(LoadString(184), MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, LoadString(139))
 
         Else
             'Change the Form Menu Drives the Mimic Mode
@@ -349,7 +318,7 @@ NextPort:
         End If
 
         If mnuClearScreen.Enabled = True And BootVersion = False And ScreenSaved = False Then
-            ret = MsgBox(LoadString(178), CType(MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore, MsgBoxStyle), LoadString(179))
+            ret = MsgBox(LoadString(178), MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore, LoadString(179))
             If ret = MsgBoxResult.Cancel Then Exit Sub
             ' ret is checked again after saving, so a cancel in the save step stops the
             ' disconnect.

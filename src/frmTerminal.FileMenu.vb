@@ -10,7 +10,6 @@ Partial Friend Class frmTerminal
         Dim pathend As Integer
         Dim buttons, overwrite As Short
         Dim temp2 As String
-        Dim Work As String
 
         mnuCloseLog_Click()
 
@@ -39,8 +38,7 @@ Partial Friend Class frmTerminal
                     'cannot send another file &
                     'succesful.  Must check the last received file
                 ElseIf MBNewVersion = False Then
-                    Work = StartCmd & "em on" & EndCmd
-                    SendCommand2(Work, 0, False)
+                    SendCommand2(StartCmd & "em on" & EndCmd, 0, False)
                 End If
                 emb_off:
             Else
@@ -186,8 +184,7 @@ Partial Friend Class frmTerminal
             If BootVersion = True Then
                 BootIgnored = True
                 MBFile = True
-                Work = StartCmd & "mr" & EndCmd
-                SendCommand3(Work, 0, False)
+                SendCommand3(StartCmd & "mr" & EndCmd, 0, False)
                 BootIgnored = False
             End If
             frmCancelSend.DefInstance.Show(Me)
@@ -198,8 +195,7 @@ Partial Friend Class frmTerminal
 
             ReceiveFinished = False
             If BootVersion = False Then
-                Work = StartCmd & "pr " & ReceiveFileName & EndCmd
-                SendCommand3(Work, 0, False)
+                SendCommand3(StartCmd & "pr " & ReceiveFileName & EndCmd, 0, False)
             End If
             StartTiming()
 
@@ -228,8 +224,7 @@ Partial Friend Class frmTerminal
             DoProcessShow = False
             If BootVersion = False Then
                 If (embOff = False) And (MBNewVersion = True) Then
-                    Work = StartCmd & "em on" & EndCmd
-                    SendCommand2(Work, 0, False)
+                    SendCommand2(StartCmd & "em on" & EndCmd, 0, False)
                     Text1.Enabled = True
                     Text1.Text = LoadString(109)
                     Text1.Enabled = False
@@ -255,8 +250,7 @@ Partial Friend Class frmTerminal
         End If
 
         If Echo = True Then
-            Work = StartCmd & MBPort & " off" & EndCmd
-            SendCommand3(Work, 0, False)
+            SendCommand3(StartCmd & MBPort & " off" & EndCmd, 0, False)
         End If
 
     End Sub
@@ -537,10 +531,6 @@ Partial Friend Class frmTerminal
                             Pos3 = 9
                         End If
                     ElseIf Pos3 = 6 Then
-                        Dim temp_still_data As Long
-
-
-                        temp_still_data = Loc(hSend)
                         If data_read = False Then
                             lbyte = ubyte
                             ubyte = 0

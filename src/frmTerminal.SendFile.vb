@@ -18,15 +18,12 @@ Partial Friend Class frmTerminal
         Dim MaxCount As Short
         Dim Ready As Boolean
         Dim FPos As Integer
-        Dim scount1 As Integer
-        Dim I As Integer
         Dim tempDat As String
         Dim cFile As String
         Dim Abort As Boolean
         Dim PartS As String
         Dim Buff() As Byte
         Dim Tvar As Boolean
-        Dim ct() As Integer
         Dim hTemp As Integer
         Dim NoWait As Boolean
         Dim buflen As Integer
@@ -60,9 +57,7 @@ Partial Friend Class frmTerminal
                     MsgBox(ErrorToString, MsgBoxStyle.Exclamation)
                     Exit Sub
                 Else
-                    ReDim ct(0)
-                    ct(0) = hTemp
-                    FileClose(ct)
+                    FileClose(hTemp)
                 End If
                 hTemp = 0
 
@@ -240,9 +235,7 @@ GETFILE:
                 GoTo SOFTVER
             Else
                 If user_only = True AndAlso ver_conflit() Then
-                    ReDim ct(0)
-                    ct(0) = hSend
-                    FileClose(ct)
+                    FileClose(hSend)
                     IO.File.Delete(cFile)
                     Exit Sub
                 End If
@@ -256,9 +249,7 @@ RETFROMLIST:
             If MB25C = True Then
                 Call SelLanguage.DefInstance.ShowDialog()
                 If NoChange = True Then
-                    ReDim ct(0)
-                    ct(0) = hSend
-                    FileClose(ct)
+                    FileClose(hSend)
                     IO.File.Delete(cFile)
                     Exit Sub
                 End If
@@ -301,9 +292,7 @@ RETFROMLIST:
 
             If (flash_wait = 5) Then
                 If ModelUpdate = False Then
-                    ReDim ct(0)
-                    ct(0) = hSend
-                    FileClose(ct)
+                    FileClose(hSend)
                 End If
                 MsgBox(LoadString(292) + Microsoft.VisualBasic.Chr(13) + Microsoft.VisualBasic.Chr(10) + LoadString(293), MsgBoxStyle.Exclamation)
                 IO.File.Delete(cFile)
@@ -327,9 +316,7 @@ RETFROMLIST:
 
         ' The source must be closed before HexToBin reads it by path. hSend is then reopened on
         ' the converted temp file.
-        ReDim ct(0)
-        ct(0) = hSend
-        FileClose(ct)
+        FileClose(hSend)
 
         ' A failed conversion is acted on only after the wait for the flash reply, where Abort is
         ' checked.
@@ -501,7 +488,7 @@ NEXT_ONE:
             End If
             frmCancelSend.DefInstance.Command1.Visible = True
             ReDim Buff(MaxCount - 1)
-            Do While (CBool(EOF(hSend)) = False) And (FPos < startadd) And (CancelSend = False)
+            Do While (EOF(hSend) = False) And (FPos < startadd) And (CancelSend = False)
                 FPos = CInt(Loc(hSend))
                 ' The last chunk shrinks to what is left, e.g. Count 1000 and MaxCount 512 give
                 ' 512 then 488. At 0 left Buff is empty and the loop exits.
@@ -527,19 +514,15 @@ NEXT_ONE:
                 Else
                     Exit Do
                 End If
-
-                I = 0 ' Set the Initial value of I to 0.
                 AxMSCom.Write(Buff, 0, Buff.Length)
                 If NoWait Then
-                    Timer3.Enabled = False ' Disable the timer.
-                    Timer3.Interval = 250 ' Set the Interval to 250ms.
-                    Timer3.Enabled = True ' Enable the timer.
+                    Timer3.Enabled = False
+                    Timer3.Interval = 250
+                    Timer3.Enabled = True
                     ' This waits until Timer3.Enabled goes False, which this method never sets
                     ' itself.
                     While Timer3.Enabled
                         System.Windows.Forms.Application.DoEvents()
-                        scount1 += 1 ' Increment scount1 by 1 and
-                        scount1 -= 1 ' decrement it again.
                     End While
 
                     Do
@@ -552,7 +535,7 @@ NEXT_ONE:
                         Else
                             Ready = Ready And AxMSCom.BytesToWrite = 0 And AxMSCom.CtsHolding
                         End If
-                    Loop Until Ready Or CancelSend ' Keep looping until Ready or CancelSend.
+                    Loop Until Ready Or CancelSend
                     If CancelSend Then
                         If flash_wait > 0 Then
                             flash_wait = 0 '-fix
@@ -596,12 +579,10 @@ NEXT_ONE:
                             Ready = Ready And AxMSCom.BytesToWrite = 0 And AxMSCom.CtsHolding
                         End If
                     End If
-                Loop Until Ready Or CancelSend ' Keep looping until Ready or CancelSend.
+                Loop Until Ready Or CancelSend
 
                 If CancelSend And ProFinished Then
-                    ReDim ct(0)
-                    ct(0) = hSend
-                    FileClose(ct)
+                    FileClose(hSend)
                     Me.Close()
                     Exit Sub
                 End If
@@ -619,9 +600,9 @@ NEXT_ONE:
             Loop
 
             ' After the last chunk this waits up to 5000 ms, or until flash_wait reaches 4.
-            Timer3.Enabled = False ' Disable the timer.
-            Timer3.Interval = 5000 ' Set the Interval to 5000ms.
-            Timer3.Enabled = True ' Enable the timer.
+            Timer3.Enabled = False
+            Timer3.Interval = 5000
+            Timer3.Enabled = True
             While Timer3.Enabled
                 System.Windows.Forms.Application.DoEvents()
                 If flash_wait = 4 Then
@@ -633,7 +614,7 @@ NEXT_ONE:
         ElseIf Me.AccessibleName = "usb" Then
             StartTiming()
 
-            Do While (CBool(EOF(hSend)) = False) And (CancelSend = False)
+            Do While (EOF(hSend) = False) And (CancelSend = False)
                 FPos = CInt(Loc(hSend))
                 If (Count - FPos) < MaxCount Then MaxCount = CShort(Count - FPos)
                 If (FPos - SCount) >= 100 Then
@@ -671,28 +652,23 @@ NEXT_ONE:
                         Else
                             Ready = Ready And AxMSCom.BytesToWrite = 0 And AxMSCom.CtsHolding
                         End If
-                        scount1 = I
                     End If
-                Loop Until Ready Or CancelSend ' Keep looping until Ready or CancelSend.
+                Loop Until Ready Or CancelSend
 
                 If CancelSend Then
                     If ProFinished Then
-                        ReDim ct(0)
-                        ct(0) = hSend
-                        FileClose(ct)
+                        FileClose(hSend)
                         Me.Close()
                         Exit Sub
                     End If
                 End If
             Loop
 
-            Timer3.Enabled = False ' Disable the timer.
-            Timer3.Interval = 200 ' Set the Interval to 200ms.
-            Timer3.Enabled = True ' Enable the timer.
+            Timer3.Enabled = False
+            Timer3.Interval = 200
+            Timer3.Enabled = True
             While Timer3.Enabled
                 System.Windows.Forms.Application.DoEvents()
-                scount1 += 1 ' Increment scount1 by 1 and
-                scount1 -= 1 ' decrement it again.
             End While
         Else
 
@@ -700,7 +676,7 @@ NEXT_ONE:
 
             ' CShort(True) is -1, so the And keeps hSend while both flags hold. For example, with
             ' hSend 3: 3 And -1 And -1 = 3, but 3 And -1 And 0 = 0.
-            Do While (hSend And CShort(CBool(EOF(hSend)) = False) And CShort(CancelSend = False))
+            Do While (hSend And CShort(EOF(hSend) = False) And CShort(CancelSend = False))
                 FileGet(hSend, msval)
                 SCount = SCount + 1
                 If (SCount - FPos) >= 100 Then
@@ -741,9 +717,7 @@ NEXT_ONE:
                     End If
                 Loop Until Ready Or CancelSend
                 If CancelSend And ProFinished Then
-                    ReDim ct(0)
-                    ct(0) = hSend
-                    FileClose(ct)
+                    FileClose(hSend)
                     Me.Close()
                     Exit Sub
                 End If
@@ -754,9 +728,7 @@ NEXT_ONE:
 ' This is the common cleanup: it closes hSend, deletes the temp file and restores the toolbar for
 ' text sends.
 LAB5:
-        ReDim ct(0)
-        ct(0) = hSend
-        FileClose(ct)
+        FileClose(hSend)
 
         If IO.File.Exists(cFile) Then
             IO.File.Delete(cFile)
@@ -787,13 +759,11 @@ LAB5:
 
         ' A 1000 ms pause comes before "end". It is skipped for mimic and boot runs.
         If Tvar = False And BootVersion = False Then
-            Timer3.Enabled = False ' Disable the timer.
-            Timer3.Interval = 1000 ' Set the Interval to 1000ms.
-            Timer3.Enabled = True ' Enable the timer.
+            Timer3.Enabled = False
+            Timer3.Interval = 1000
+            Timer3.Enabled = True
             While Timer3.Enabled
                 System.Windows.Forms.Application.DoEvents()
-                scount1 += 1 ' Increment scount1 by 1 and
-                scount1 -= 1 ' decrement it again.
             End While
             SendCommand2(StartCmd + "end" + EndCmd, 0, False)
         End If

@@ -434,7 +434,6 @@ VS_ERROR:
     ''' and restores the menus and buttons.
     ''' </summary>
     Private Sub Timer4_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer4.Tick
-        Dim TmpStr As String
         If DoDir Then
             DoDir = False
             WaitCmd = False
@@ -445,13 +444,11 @@ VS_ERROR:
                 DisplayFile = DisplayFile - 2
                 If DisplayFile > 0 Then
                     'resume emboss file display
-                    TmpStr = StartCmd & "em on" & EndCmd
-                    SendCommand3(TmpStr, 0, False)
+                    SendCommand3(StartCmd & "em on" & EndCmd, 0, False)
                     embOff = False
                 End If
                 If Echo Then
-                    TmpStr = StartCmd & MBPort & " off" & EndCmd
-                    SendCommand3(TmpStr, 0, False)
+                    SendCommand3(StartCmd & MBPort & " off" & EndCmd, 0, False)
                 End If
                 DisplayFile = 0
                 If Not embOff Then

@@ -210,7 +210,7 @@ Partial Friend Class frmTerminal
         For Each item As MenuItem In MenuLanguage.MenuItems
             ' Each language item is captioned by the string whose ID equals its language number,
             ' e.g. item 1033 shows LoadString(1033).
-            item.Text = LoadString(CUInt(CInt(item.Tag)))
+            item.Text = LoadString(CUInt(item.Tag))
         Next item
     End Sub
 
@@ -404,17 +404,11 @@ EventExitSub:
         End If
     End Sub
     Private Sub embOpen()
-        Dim cmd As String
-        Dim Ecode As Short
-        Dim Boot As Boolean
         ' Nothing is sent while DirRet is 2 or in boot mode.
         If DirRet = 2 Or BootVersion Then Exit Sub
         If embOff Then
             If MBOpen Then
-                cmd = StartCmd & "em on" & EndCmd
-                Ecode = 0
-                Boot = False
-                SendCommand2(cmd, Ecode, Boot)
+                SendCommand2(StartCmd & "em on" & EndCmd, 0, False)
                 Text1.Enabled = True
                 Text1.Text = LoadString(109)
                 Text1.Enabled = False
@@ -430,10 +424,7 @@ EventExitSub:
         Else
             ' Turning mirror off resets the menus and indicator even when the device is not open.
             If MBOpen Then
-                cmd = StartCmd & "em off" & EndCmd
-                Ecode = 0
-                Boot = False
-                SendCommand2(cmd, Ecode, Boot)
+                SendCommand2(StartCmd & "em off" & EndCmd, 0, False)
             End If
             Text1.Enabled = True
             Text1.Text = LoadString(110)
@@ -455,31 +446,19 @@ EventExitSub:
         mnuChatMode_Click(eventSender, eventArgs)
     End Sub
     Public Sub mnuChatMode_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuChatMode.Click
-        Dim cmd As String
-        Dim Ecode As Short
-        Dim Boot As Boolean
         ' Checked means chat is on, so this branch turns it off.
         If mnuChatMode.Checked Then
             If Not mimicOn Then
                 ' Versions starting with "M" or "V" with Option2 set toggle chat with the chat
                 ' command; others switch the port on or off directly.
                 If (Mid(VerStr, 1, 1) = "M" Or Mid(VerStr, 1, 1) = "V") And (Option2 > 0) Then
-                    cmd = StartCmd & "chat" & EndCmd
-                    Ecode = 0
-                    Boot = False
-                    SendCommand3(cmd, Ecode, Boot)
+                    SendCommand3(StartCmd & "chat" & EndCmd, 0, False)
                     realChat = False
                     If (MBPort = "usb") Then
-                        cmd = StartCmd & MBPort & " off" & EndCmd
-                        Ecode = 0
-                        Boot = False
-                        SendCommand3(cmd, Ecode, Boot)
+                        SendCommand3(StartCmd & MBPort & " off" & EndCmd, 0, False)
                     End If
                 Else
-                    cmd = StartCmd & MBPort & " off" & EndCmd
-                    Ecode = 0
-                    Boot = False
-                    SendCommand3(cmd, Ecode, Boot)
+                    SendCommand3(StartCmd & MBPort & " off" & EndCmd, 0, False)
                 End If
             End If
             mnuChatMode.Checked = False
@@ -491,22 +470,13 @@ EventExitSub:
         Else
             If Not mimicOn Then
                 If (Mid(VerStr, 1, 1) = "M" Or Mid(VerStr, 1, 1) = "V") And (Option2 > 0) Then
-                    cmd = StartCmd & "chat" & EndCmd
-                    Ecode = 0
-                    Boot = False
-                    SendCommand3(cmd, Ecode, Boot)
+                    SendCommand3(StartCmd & "chat" & EndCmd, 0, False)
                     realChat = True
                     If (MBPort = "usb") Then
-                        cmd = StartCmd & MBPort & " on" & EndCmd
-                        Ecode = 0
-                        Boot = False
-                        SendCommand3(cmd, Ecode, Boot)
+                        SendCommand3(StartCmd & MBPort & " on" & EndCmd, 0, False)
                     End If
                 Else
-                    cmd = StartCmd & MBPort & " on" & EndCmd
-                    Ecode = 0
-                    Boot = False
-                    SendCommand3(cmd, Ecode, Boot)
+                    SendCommand3(StartCmd & MBPort & " on" & EndCmd, 0, False)
                 End If
             End If
             'Workaround for MB v1.3ß bug r.e. alphanumeric prefix char
@@ -550,17 +520,11 @@ EventExitSub:
 EventExitSub:
     End Sub
     Private Sub mnuCloseLog_Click()
-        Dim cmd As String
-        Dim EndErrCode As Short
-        Dim BootFlag As Boolean
 
         ' During a transfer only a cancel is requested; the log file stays open here.
         If DoProcessShow Then
             If ReceiveNoEcho Then
-                cmd = StartCmd & "a"
-                EndErrCode = 0
-                BootFlag = False
-                SendCommand3(cmd, EndErrCode, BootFlag)
+                SendCommand3(StartCmd & "a", 0, False)
             End If
             CancelSend = True
         Else
@@ -578,9 +542,6 @@ EventExitSub:
     End Sub
     Public Sub mnuDisplayFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuDisplayFile.Click
 
-        Dim cmd As String
-        Dim EndErrCode As Short
-        Dim BootFlag As Boolean
         Dim ErrorReturn As Boolean
 
         tbrToolbar.Buttons("buttonDisplayFile").Enabled = False
@@ -619,10 +580,7 @@ EventExitSub:
             ' Mirror is turned off while the directory is listed; DisplayFile = 1 records that it
             ' must be turned back on.
             If Not embOff Then
-                cmd = StartCmd & "em off" & EndCmd
-                EndErrCode = 0
-                BootFlag = False
-                SendCommand3(cmd, EndErrCode, BootFlag)
+                SendCommand3(StartCmd & "em off" & EndCmd, 0, False)
                 embOff = True
                 DisplayFile = 1
                 mnuMimicDisconnect.Enabled = False
@@ -637,17 +595,11 @@ EventExitSub:
             ' menus stay disabled.
             If DirRet = 0 Then
                 If DisplayFile > 0 Then
-                    cmd = StartCmd & "em on" & EndCmd
-                    EndErrCode = 0
-                    BootFlag = False
-                    SendCommand3(cmd, EndErrCode, BootFlag)
+                    SendCommand3(StartCmd & "em on" & EndCmd, 0, False)
                     embOff = False
                 End If
                 If Echo Then
-                    cmd = StartCmd & MBPort & " off" & EndCmd
-                    EndErrCode = 0
-                    BootFlag = False
-                    SendCommand3(cmd, EndErrCode, BootFlag)
+                    SendCommand3(StartCmd & MBPort & " off" & EndCmd, 0, False)
                 End If
                 DisplayFile = 0
                 If Not embOff Then

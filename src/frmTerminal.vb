@@ -58,7 +58,6 @@ Partial Friend Class frmTerminal
 	Dim startadd As Long
 	Dim Caption As String
     Private CurrentEncoding As Text.Encoding
-	Dim AccesibleName As String
 	
 	''' <summary>
 	''' Holds the first qualifying instance of this form so other code can reach it without a
