@@ -44,7 +44,7 @@ Module Module1
 	Public Const ETX As Short = 3 'end of text, the mimic probe
 	Public Const EM_GETRECT As Integer = &HB2
 
-	'device languages; comRout shows string 199 + the value
+	'device languages; DeviceVersionText shows string 199 + the value
 	Public Enum Languages
 		U_S_ = 1
 		U_K

@@ -57,10 +57,10 @@ Partial Friend Class frmTerminal
         Loop Until ret <> 0
 
         Dim I, TxtSize As Integer
-        Dim Text1 As String
+        Dim Chunk As String
         Dim pos As Integer
         Dim N As Short
-        Dim eoy As Boolean
+        Dim Ready As Boolean
         Dim ch As String
 
         ' Walks back to the last separator so FileDir keeps the folder without its trailing
@@ -144,32 +144,32 @@ Partial Friend Class frmTerminal
                 SCount = I
             End If
             If N > 0 Then
-                Text1 = Space(N)
-                FileGet(hSend, Text1, -1)
+                Chunk = Space(N)
+                FileGet(hSend, Chunk, -1)
             Else
                 Exit Do
             End If
-            scan_screen_string(Text1)
-            Call AxMSCom.Write(Text1)
+            scan_screen_string(Chunk)
+            Call AxMSCom.Write(Chunk)
             If Err.Number <> 0 Then
                 MsgBox(ErrorToString(), MsgBoxStyle.Exclamation)
                 Exit Do
             End If
             ' Waits until the output buffer is empty and the device asserts its handshake line.
             ' Port s1 is checked on CTS, and the other ports on DSR. DoEvents keeps the Cancel
-            ' button responsive during the wait. If ValidPort(0) is False, eoy stays True and
+            ' button responsive during the wait. If ValidPort(0) is False, Ready stays True and
             ' there is no wait.
             Do
-                eoy = True
+                Ready = True
                 Application.DoEvents()
                 If ValidPort(0) Then
                     If MBPort <> "s1" Then
-                        eoy = eoy And AxMSCom.BytesToWrite = 0 And AxMSCom.DsrHolding = True
+                        Ready = Ready And AxMSCom.BytesToWrite = 0 And AxMSCom.DsrHolding = True
                     Else
-                        eoy = eoy And AxMSCom.BytesToWrite = 0 And AxMSCom.CtsHolding = True
+                        Ready = Ready And AxMSCom.BytesToWrite = 0 And AxMSCom.CtsHolding = True
                     End If
                 End If
-            Loop Until eoy Or CancelSend
+            Loop Until Ready Or CancelSend
             ' Cancelling while ProFinished is set closes the whole terminal form instead of
             ' restoring the toolbar below.
             If CancelSend And ProFinished Then
@@ -716,7 +716,7 @@ Partial Friend Class frmTerminal
                     tbrToolbar.Buttons("EmbossFile").Visible = True
                     tbrToolbar.Buttons("EmbossFile").Enabled = True
                     tbrToolbar.Buttons("SaveFile").Visible = True
-                    Tmp = comRout()
+                    Tmp = DeviceVersionText()
                     ' After the routing text is read, the port command is sent with "off".
                     SendCommand3(StartCmd & MBPort & " off" & EndCmd, 0, False)
                 End If    'ifBoot&Mb3

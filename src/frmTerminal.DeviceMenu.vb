@@ -45,7 +45,8 @@ Partial Friend Class frmTerminal
             embOpen()
         End If
 
-        ' The version flags are cleared so that comRout does not use a previous device's version.
+        ' The version flags are cleared so that DeviceVersionText does not use a previous device's
+        ' version.
         VerStr = ""
         V803 = False
         V805 = False
@@ -389,7 +390,7 @@ NextPort:
         sbrStatus.Visible = False
     End Sub
 
-    Private Function comRout() As String
+    Private Function DeviceVersionText() As String
 
         Dim VersionStr As String
         Dim poVer As Short
@@ -524,7 +525,7 @@ NextPort:
             Case Is = Languages.Turkish
                 VersionStr = VersionStr + LoadString(225)
         End Select
-        comRout = VersionStr
+        DeviceVersionText = VersionStr
     End Function
 
     Public Sub mnuReceiveFile_Popup(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuReceiveFile.Popup

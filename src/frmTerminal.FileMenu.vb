@@ -8,15 +8,15 @@ Partial Friend Class frmTerminal
     Public Sub mnuReceiveFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuReceiveFile.Click
         On Error Resume Next
         Dim pathend As Integer
-        Dim buttons, overwrite As Short
+        Dim TitleId, overwrite As Short
         Dim temp2 As String
 
         mnuCloseLog_Click()
 
         ' Boot and mimic modes skip the device directory dialog. DirRet = 2 makes the save dialog
-        ' open, and FLength (1024 * 1024) becomes the progress maximum.
+        ' open, and FLength (the ROM size) becomes the progress maximum.
         If BootVersion = True Or mimicOn = True Then
-            FLength = 1048576
+            FLength = ROMLEN
             MemFlash = True
             DirRet = 2
         Else
@@ -55,14 +55,14 @@ Partial Friend Class frmTerminal
                 OpenLog.Title = LoadString(142) 'get the title from string table
                 OpenLog.Filter = LoadString(143) & "(*.Bin)|*.Bin" 'get the title from string table
                 OpenLog.FileName = ".bin"
-                buttons = 142
+                TitleId = 142
             Else
                 If mimicOn = True Then
                     OpenLog.Title = LoadString(177)
-                    buttons = 177
+                    TitleId = 177
                 Else
                     OpenLog.Title = LoadString(141) ' get the title from string table
-                    buttons = 141
+                    TitleId = 141
                 End If
 
                 OpenLog.Filter = "Text File(*.TXT)|*.txt"
@@ -105,7 +105,7 @@ Partial Friend Class frmTerminal
                 End If
 
                 If ret Then
-                    overwrite = MsgBox(LoadString(144) & Temp & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, LoadString(buttons))
+                    overwrite = MsgBox(LoadString(144) & Temp & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, LoadString(TitleId))
                 Else
                     overwrite = 0
                 End If
@@ -431,15 +431,15 @@ Partial Friend Class frmTerminal
 
     ''' <summary>
     ''' Converts the open Intel HEX file hSend into outfilename one character at a time with a state
-    ''' machine. Pos3 = 1 expects the byte count, 2 the 16-bit address, 3 the record type, 4 a start
-    ''' address, 5 data, 6 an extended address, and 7 skips to the checksum. outfilename must
+    ''' machine. RecordField = 1 expects the byte count, 2 the 16-bit address, 3 the record type, 4 a
+    ''' start address, 5 data, 6 an extended address, and 7 skips to the checksum. outfilename must
     ''' already exist because of FileMode.Open. Returns False when cancelled or when a record
     ''' checksum fails.
     ''' </summary>
     Private Function HexToBin(ByVal outfilename As String) As Boolean
         Dim DBUFFER As Byte
         Dim ch, data_count, data_low_add As Integer
-        Dim Pos3, data_pos, xdata_count, ext_add As Integer
+        Dim RecordField, data_pos, xdata_count, ext_add As Integer
         Dim low_add As Long
         Dim data_read, load_finished As Boolean
         Dim addstrlen As Integer
@@ -455,8 +455,8 @@ Partial Friend Class frmTerminal
         filelen = LOF(hSend)
 
         outfile = New FileStream(outfilename, FileMode.Open)
-        Dim readFile As BinaryWriter
-        readFile = New BinaryWriter(outfile)
+        Dim binWriter As BinaryWriter
+        binWriter = New BinaryWriter(outfile)
 
         CancelSend = False
         frmCancelSend.DefInstance.Text = LoadString(151)
@@ -478,10 +478,10 @@ Partial Friend Class frmTerminal
 
             If DBUFFER = Asc(":") Then
 
-                Pos3 = 1
+                RecordField = 1
                 data_pos = 0
                 ch = 0
-            ElseIf Pos3 = 1 Or data_count > 0 Then
+            ElseIf RecordField = 1 Or data_count > 0 Then
 
                 ' Hex digits come in pairs: the first is held in ubyte and the second in lbyte,
                 ' then htoi joins them.
@@ -496,49 +496,49 @@ Partial Friend Class frmTerminal
                     ' 0, otherwise the conversion is cancelled.
                     If ch > &HFFS Then ch = ch - &H100S
 
-                    If Pos3 = 1 Then
+                    If RecordField = 1 Then
                         xdata_count = DBUFFER
                         ' A record is count + 5 bytes: count, two address bytes, type, data and
                         ' checksum. For ":10..." that is 0x10 + 5 = 21 pairs, so data_count
                         ' reaches 0 exactly on the checksum byte.
                         data_count = xdata_count + 5
-                        Pos3 = 2
+                        RecordField = 2
                         data_low_add = 0
-                    ElseIf Pos3 = 2 Then
+                    ElseIf RecordField = 2 Then
                         If data_low_add = 0 Then
                             low_add = DBUFFER
                             data_low_add = data_low_add + 1
                         Else
                             low_add = low_add << 8
                             low_add = low_add + DBUFFER
-                            Pos3 = 3
+                            RecordField = 3
                         End If
-                    ElseIf Pos3 = 3 Then
+                    ElseIf RecordField = 3 Then
 
                         If DBUFFER = 0 Then
-                            Pos3 = 5
+                            RecordField = 5
                             load_finished = True
                         ElseIf DBUFFER = 1 Then
-                            Pos3 = 8
+                            RecordField = 8
                         ElseIf DBUFFER = 2 Then
                             'import extended address
-                            Pos3 = 6
+                            RecordField = 6
                         ElseIf DBUFFER = 3 Then
                             data_low_add = 4
-                            Pos3 = 4
+                            RecordField = 4
                         ElseIf DBUFFER = 4 Then
                             'We don't need the CPU type field now
-                            Pos3 = 9
+                            RecordField = 9
                         End If
-                    ElseIf Pos3 = 6 Then
+                    ElseIf RecordField = 6 Then
                         If data_read = False Then
                             lbyte = ubyte
                             ubyte = 0
                         End If
                         data_read = False
                         ext_add = htoi()
-                        Pos3 = 7
-                    ElseIf Pos3 = 4 Then
+                        RecordField = 7
+                    ElseIf RecordField = 4 Then
                         If data_low_add > 0 Then
                             If data_low_add = 4 Then
                                 startadd = DBUFFER
@@ -547,9 +547,9 @@ Partial Friend Class frmTerminal
                             End If
                             data_low_add = data_low_add - 1
                         Else
-                            Pos3 = 7
+                            RecordField = 7
                         End If
-                    ElseIf Pos3 = 5 Then
+                    ElseIf RecordField = 5 Then
                         If xdata_count > 0 Then
                             ' The seek happens only at the first data byte of each type 0 record.
                             ' The following bytes of that record are written sequentially.
@@ -569,20 +569,20 @@ Partial Friend Class frmTerminal
                                 ' ext_add is the upper part of the file offset. For example,
                                 ' ext_add 1 with low_add 0x2000 writes at 0x12000 (73728).
                                 pos = (ext_add << 16) + low_add
-                                readFile.Seek(pos, SeekOrigin.Begin)
+                                binWriter.Seek(pos, SeekOrigin.Begin)
                                 load_finished = False
                             End If
-                            readFile.Write(DBUFFER)
+                            binWriter.Write(DBUFFER)
 
                             last_add = last_add + DBUFFER
                             If last_add > 255 Then last_add = last_add - 256
                             end_add = end_add + 1
                             xdata_count = xdata_count - 1
                         Else
-                            Pos3 = 7
+                            RecordField = 7
                         End If
-                    ElseIf Pos3 = 9 Then
-                        Pos3 = 6
+                    ElseIf RecordField = 9 Then
+                        RecordField = 6
                         data_read = True
                     End If
                     data_pos = 0
@@ -605,7 +605,7 @@ Partial Friend Class frmTerminal
         Application.DoEvents()
         frmCancelSend.DefInstance.Close()
         If CancelSend = True Then
-            readFile.Close()
+            binWriter.Close()
             HexToBin = False
         Else
             CancelSend = True 'for sending procedure
@@ -613,11 +613,11 @@ Partial Friend Class frmTerminal
 
             ' startadd is reused here to hold the final writer position. Any start address read
             ' from a type 3 record is replaced.
-            startadd = readFile.Seek(0, SeekOrigin.Current)
+            startadd = binWriter.Seek(0, SeekOrigin.Current)
 
             'get the chackor
             FileClose(hSend)
-            readFile.Close()
+            binWriter.Close()
             ' Every position between the count of data bytes written and the final position is
             ' counted as 0xFF. For example, 3 bytes summing 0x10 with end position 5 give 0x10 +
             ' 255 + 255 = 526, and 526 mod 256 = 0x0E.
@@ -677,11 +677,11 @@ Partial Friend Class frmTerminal
         startadd = &H0S
 
         outfile = New FileStream(outfilename, FileMode.Open)
-        Dim readFile As BinaryWriter
-        readFile = New BinaryWriter(outfile)
+        Dim binWriter As BinaryWriter
+        binWriter = New BinaryWriter(outfile)
         textfile = New FileStream(infilename, FileMode.Open)
-        Dim readLine As StreamReader
-        readLine = New StreamReader(textfile)
+        Dim lineReader As StreamReader
+        lineReader = New StreamReader(textfile)
         Dim filelen As Long
         filelen = textfile.Length
 
@@ -696,7 +696,7 @@ Partial Friend Class frmTerminal
         DoProcessShow = True
         Application.DoEvents()
 
-        line = readLine.ReadLine
+        line = lineReader.ReadLine
         reachEnd = False
         count = 0
         Dim low_add, data_low_add, last_add As Integer
@@ -704,8 +704,8 @@ Partial Friend Class frmTerminal
         Dim size As Integer
         size = 0
         lastByte = &HFFS
-        Dim files As Integer
-        files = filelen \ 12
+        Dim progressStep As Integer
+        progressStep = filelen \ 12
         Try
         ' VB treats an empty string as equal to vbNullString, so the loop stops at end of file or
         ' at the first blank line.
@@ -742,13 +742,13 @@ Partial Friend Class frmTerminal
                 ' Padding is only added forward, so records must come in ascending address order.
                 ' A record at a lower address is appended at the current position.
                 While size > count
-                    readFile.Write(lastByte)
+                    binWriter.Write(lastByte)
                     count = count + 1
                     p = p + 1
                 End While
 
                 For i As Integer = 4 To bytes.GetLength(0) - 2 Step 1
-                    readFile.Write(bytes(i))
+                    binWriter.Write(bytes(i))
                     end_add = end_add + 1
                     last_add = last_add + bytes(i)
                     If last_add > 255 Then
@@ -760,21 +760,21 @@ Partial Friend Class frmTerminal
             End If
             ' The progress bar is refreshed whenever about filelen / 12 more bytes have been
             ' written.
-            If last_percent + files < p Then
+            If last_percent + progressStep < p Then
                 frmCancelSend.DefInstance.Label3.Text = Str(p)
                 frmCancelSend.DefInstance.ProgressBar1.Value = textfile.Position
                 Application.DoEvents()
                 last_percent = p
             End If
 
-            line = readLine.ReadLine
+            line = lineReader.ReadLine
         Loop
         Catch ex As Exception
             ' A line of other than hex pairs, or a record too short for its fields, ends the
             ' conversion as a bad checksum does.
             reachEnd = True
         End Try
-        readLine.Close()
+        lineReader.Close()
         If reachEnd = True Then
             CancelSend = True
         End If
@@ -782,15 +782,15 @@ Partial Friend Class frmTerminal
         Application.DoEvents()
         frmCancelSend.DefInstance.Close()
         If CancelSend = True Then
-            readFile.Close()
+            binWriter.Close()
             HexToBin = False
         Else
             CancelSend = True 'for sending procedure
             DoProcessShow = False
-            startadd = readFile.Seek(0, SeekOrigin.Current)
+            startadd = binWriter.Seek(0, SeekOrigin.Current)
 
             'get the chackor
-            readFile.Close()
+            binWriter.Close()
             Do While end_add < startadd
                 last_add = last_add + 255
 

@@ -23,13 +23,13 @@ Partial Friend Class frmTerminal
         Dim Abort As Boolean
         Dim PartS As String
         Dim Buff() As Byte
-        Dim Tvar As Boolean
+        Dim MimicSend As Boolean
         Dim hTemp As Integer
         Dim NoWait As Boolean
         Dim buflen As Integer
         Dim msval As Byte
-        Dim frmLineSpace1 As New frmUpdate
-        Dim ExtSList As New frmModel
+        Dim frmUpdate1 As New frmUpdate
+        Dim frmModel1 As New frmModel
 
 
         ' No error is raised from here on; failures only show through the Err.Number checks. Err
@@ -73,12 +73,12 @@ Partial Friend Class frmTerminal
                     ' dialog leaves, the model list is shown instead of the line spacing dialog.
                     Dim H As String
                     H = HVersion
-                    frmLineSpace1.ShowDialog()
-                    frmLineSpace1.Dispose()
+                    frmUpdate1.ShowDialog()
+                    frmUpdate1.Dispose()
                     If NoChange = False Then
                         If H <> NVersion Then
-                            ExtSList.ShowDialog()
-                            ExtSList.Dispose()
+                            frmModel1.ShowDialog()
+                            frmModel1.Dispose()
                             If NoChange = False And ModelUpdate = True Then
                                 SendFileName = VersionOld
                                 ' This jump skips the file picker, so hSend is not opened in this
@@ -381,7 +381,7 @@ NEXT_ONE:
         ' Count is the file length in bytes. It bounds the text sends and the test send.
         Count = CInt(LOF(hSend))
         If mimicOn = True Then
-            Tvar = True
+            MimicSend = True
             frmCancelSend.DefInstance.Text = LoadString(153)
         ElseIf BootVersion Then
             If TestVer > 0 Then
@@ -428,7 +428,7 @@ NEXT_ONE:
             AxMSCom.DtrEnable = True
         End If
 
-        If Tvar = False And BootVersion = False Then
+        If MimicSend = False And BootVersion = False Then
             ' Echo is switched off for the send; after LAB5 it is set back from Echo.
             SendCommand2(StartCmd & MBPort & " off" & EndCmd, 0, False)
         End If
@@ -758,7 +758,7 @@ LAB5:
         frmCancelSend.DefInstance.Close()
 
         ' A 1000 ms pause comes before "end". It is skipped for mimic and boot runs.
-        If Tvar = False And BootVersion = False Then
+        If MimicSend = False And BootVersion = False Then
             Timer3.Enabled = False
             Timer3.Interval = 1000
             Timer3.Enabled = True

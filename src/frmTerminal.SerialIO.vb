@@ -12,8 +12,8 @@ Partial Friend Class frmTerminal
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' ShowData_1 is invoked through Me.Invoke so that ShowData runs on the UI thread. The serial
-    ''' DataReceived event is raised on a worker thread.
+    ''' ShowDataCallback is invoked through Me.Invoke so that ShowData runs on the UI thread. The
+    ''' serial DataReceived event is raised on a worker thread.
     ''' </summary>
     Public Delegate Sub ShowDataDelegate(ByRef data As String)
 
@@ -382,7 +382,7 @@ VS_ERROR:
                     End If
                 Else
                     ' Invoke blocks this thread until ShowData has finished on the UI thread.
-                    Me.Invoke(ShowData_1, NewData)
+                    Me.Invoke(ShowDataCallback, NewData)
                 End If
             Else
                 ' Without a good port, the data only goes to TmpStr, upper-cased.
@@ -721,19 +721,19 @@ VS_ERROR:
             End If
         ElseIf ValidLanguage = 24 And TestVer = 1 And Not Timer2.Enabled Then
             If Not AlreadySend Then
-                If e.KeyValue = &HDDS Then 'convert the Korean character
+                If e.KeyValue = Keys.OemCloseBrackets Then 'convert the Korean character
                     'charater "]"
                     SendChar("}")
                     KorCount += 1
-                ElseIf e.KeyValue = &HE5S Then 'charater "space+"
-                ElseIf e.KeyValue = 21 Then 'charater " space_"
-                ElseIf e.KeyValue = 16 Then 'charater "shift"
-                ElseIf e.KeyValue >= 65 And e.KeyValue <= 90 And Not e.Shift Then 'lower case letters
+                ElseIf e.KeyValue = Keys.ProcessKey Then 'charater "space+"
+                ElseIf e.KeyValue = Keys.HangulMode Then 'charater " space_"
+                ElseIf e.KeyValue = Keys.ShiftKey Then 'charater "shift"
+                ElseIf e.KeyValue >= Keys.A And e.KeyValue <= Keys.Z And Not e.Shift Then 'lower case letters
                     ' Virtual key codes 65 to 90 are upper-case letters. Adding 32 sends the
                     ' lower-case form, so 65 becomes "a".
                     SendChar(Microsoft.VisualBasic.Chr(e.KeyValue + 32))
                     KorCount += 1
-                ElseIf e.KeyValue = &HBES Then 'charater "."
+                ElseIf e.KeyValue = Keys.OemPeriod Then 'charater "."
                     SendChar(".")
                     KorCount += 1
                 Else
@@ -759,9 +759,9 @@ VS_ERROR:
 
     Private Sub Picture1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim strTitle As String
-        Dim vbBlack3d As SolidBrush
+        Dim BlackBrush As SolidBrush
         strTitle = "WelriNex"
-        vbBlack3d = New SolidBrush(Color.Black)
+        BlackBrush = New SolidBrush(Color.Black)
     End Sub
 
     Private Sub mnuMountBatten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMountBatten.Click
@@ -777,8 +777,8 @@ VS_ERROR:
     End Sub
 
     Private Sub mnuPortSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPortSettings.Click
-        Dim MBPort As New frmPortProperty
-        MBPort.Show(Me)
+        Dim frmPortProperty1 As New frmPortProperty
+        frmPortProperty1.Show(Me)
     End Sub
 
     Private Sub languageChange(ByVal sender As System.Object, ByVal e As System.Windows.Forms.InputLanguageChangedEventArgs) Handles Me.InputLanguageChanged

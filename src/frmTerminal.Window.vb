@@ -14,7 +14,7 @@ Partial Friend Class frmTerminal
 		' checks further down see their own failures, not those of the font or drive calls.
 		On Error Resume Next
 
-		ShowData_1 = New frmTerminal.ShowDataDelegate(AddressOf ShowData)
+		ShowDataCallback = New frmTerminal.ShowDataDelegate(AddressOf ShowData)
 
 		AxMSCom = New MBSerialPort
 		AxMSCom.RtsEnable = True
@@ -95,13 +95,13 @@ Partial Friend Class frmTerminal
         init_mbterminal(True)
 
 
-        Dim _fly As System.Drawing.FontFamily
-        For Each _fly In System.Drawing.FontFamily.Families
-            If _fly.Name = "AMILA_SP" Then
+        Dim family As System.Drawing.FontFamily
+        For Each family In System.Drawing.FontFamily.Families
+            If family.Name = "AMILA_SP" Then
                 BrlFontInstalled = True
                 Exit For
             End If
-        Next _fly
+        Next family
         ' When the braille font is not installed, it is loaded from the program folder; a result
         ' above 0 means at least one font was added.
         If BrlFontInstalled = False Then BrlFontInstalled = (AddFontResource(VB6.GetPath() & "\AMILANO_SP.TTF") > 0)
@@ -203,7 +203,7 @@ Partial Friend Class frmTerminal
         End If
         Settings.ToolTipText = LoadString(88)
 
-        MenuTools.Text = LoadString(314)
+        MenuTools.Text = LoadString(resMenuTools)
         MenuLanguage.Text = LoadString(315)
         Caption = String.Format(LoadString(100), My.Application.Info.Version.Major, My.Application.Info.Version.Minor)
         Me.Text = Caption
@@ -215,7 +215,7 @@ Partial Friend Class frmTerminal
     End Sub
 
     Private Sub frmTerminal_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
-        Dim f3 As Short
+        Dim digit As Short
         Dim KeyCode As Short = eventArgs.KeyCode
         ' The modifier bits of KeyData shifted down 16 bits: 1 is Shift, 2 is Ctrl, 4 is Alt, so
         ' the test below means Alt is held.
@@ -241,40 +241,40 @@ Partial Friend Class frmTerminal
                 ' back to the digit printed on it.
                 Dim NumPadKey As Boolean = True
                 Select Case KeyCode
-                    Case Keys.Insert, 45 'NumPad0
-                        f3 = 0
+                    Case Keys.Insert 'NumPad0
+                        digit = 0
 
-                    Case Keys.End, 35 'NumPad1
-                        f3 = 1
+                    Case Keys.End 'NumPad1
+                        digit = 1
 
-                    Case Keys.Down, 40 'NumPad2
-                        f3 = 2
+                    Case Keys.Down 'NumPad2
+                        digit = 2
 
-                    Case Keys.PageDown, 34 'NumPad3
-                        f3 = 3
+                    Case Keys.PageDown 'NumPad3
+                        digit = 3
 
-                    Case Keys.Left, 37 'NumPad4
-                        f3 = 4
+                    Case Keys.Left 'NumPad4
+                        digit = 4
 
-                    Case Keys.Clear, 12 'NumPad5
-                        f3 = 5
+                    Case Keys.Clear 'NumPad5
+                        digit = 5
 
-                    Case Keys.Right, 39 'NumPad6
-                        f3 = 6
+                    Case Keys.Right 'NumPad6
+                        digit = 6
 
-                    Case Keys.Home, 36 'NumPad7
-                        f3 = 7
+                    Case Keys.Home 'NumPad7
+                        digit = 7
 
-                    Case Keys.Up, 38 'NumPad8
-                        f3 = 8
+                    Case Keys.Up 'NumPad8
+                        digit = 8
 
-                    Case Keys.PageUp, 33 'NumPad9
-                        f3 = 9
+                    Case Keys.PageUp 'NumPad9
+                        digit = 9
                     Case Else
                         NumPadKey = False
                 End Select
                 If NumPadKey Then
-                    code = AltCode * 10 + f3
+                    code = AltCode * 10 + digit
                     If code >= 256 Then
                         code = code - 256
                     End If
@@ -542,7 +542,7 @@ EventExitSub:
     End Sub
     Public Sub mnuDisplayFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuDisplayFile.Click
 
-        Dim ErrorReturn As Boolean
+        Dim SaveEnabled As Boolean
 
         tbrToolbar.Buttons("buttonDisplayFile").Enabled = False
         tbrToolbar.Buttons("OpenLogFile").Enabled = False
@@ -553,13 +553,13 @@ EventExitSub:
         mnuFileExit.Enabled = False
         mnuChatMode.Enabled = False
         mnuHelpAbout.Enabled = False
-        ' ErrorReturn remembers whether save and clear were enabled so they can be restored
+        ' SaveEnabled remembers whether save and clear were enabled so they can be restored
         ' afterwards.
         If mnuClearScreen.Enabled Then
             tbrToolbar.Buttons("SaveFile").Enabled = False
             mnuClearScreen.Enabled = False
             mnuSaveScreen.Enabled = False
-            ErrorReturn = True
+            SaveEnabled = True
         End If
 
         StartSending = True
@@ -619,7 +619,7 @@ EventExitSub:
                 mnuChatMode.Enabled = True
                 mnuHelpAbout.Enabled = True
                 mnuMBDisconnect.Enabled = True
-                If ErrorReturn Then
+                If SaveEnabled Then
                     tbrToolbar.Buttons("SaveFile").Enabled = True
                     mnuClearScreen.Enabled = True
                     mnuSaveScreen.Enabled = True

@@ -22,7 +22,7 @@ Partial Friend Class frmTerminal
 	''' null.
 	''' </summary>
 	Public Declare Function GetProfileString Lib "kernel32" Alias "GetProfileStringA" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer) As Integer
-	Private ShowData_1 As ShowDataDelegate
+	Private ShowDataCallback As ShowDataDelegate
 	Dim TmpPicture As New PictureBox
 	Dim SCount As Integer
 	Dim RQSend As Boolean
