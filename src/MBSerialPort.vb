@@ -42,7 +42,7 @@ Public Class MBSerialPort
         Set(ByVal Value As System.String)
             ' Example: BaudRate,Parity,DatBits,StopBits  using the available values from List.Of.Ports definitions
             ' Ex. Serial.Settings = "38400,e,7,1"
-            Dim sPort As System.Array = Value.Split(",")
+            Dim sPort() As String = Value.Split(",")
             ' comma for port-parameters
             BaudRate = Convert.ToInt32(sPort(0))
             ' The parity letter n, o, e, m or s, then the data bits and the stop bits (1, 1.5 or 2).

@@ -176,7 +176,7 @@ Module Module1
         If BootIgnored = False And MBOpen = False Then
             Exit Sub
         End If
-        Dim i As Short = GoodPort - 1
+        Dim i As Short
         If Not MBFile Then
             WaitCmd = True
             ConnectFailure = True
@@ -708,7 +708,7 @@ RESCAN:
             ' after each comma, and i + pos then also steps over the space that follows it, so
             ' fields must be separated by a comma and one character. tt holds 131 fields, and the
             ' error handler only takes effect after this loop.
-            tt.SetValue(getInt(Mid(TmpStr, i), pos), cntr)
+            tt(cntr) = getInt(Mid(TmpStr, i), pos)
             i = i + pos
             cntr = cntr + 1
         End While
@@ -818,7 +818,7 @@ RESCAN:
 
 		i = 1
         While i <= imax
-            tt.SetValue(CLng(getInt(Mid(TmpStr, i), pos)), cntr)
+            tt(cntr) = getInt(Mid(TmpStr, i), pos)
             i = i + pos
             cntr = cntr + 1
         End While
@@ -1257,13 +1257,12 @@ RESCAN:
 
 	Sub init_mbterminal(ByRef entry As Boolean)
 		Dim filnr As Short
-		Dim RecStr As String
 		Dim readstr As String
 		Dim filename As String
-		Dim id, rate, last, jk As Short
+		Dim last As Short
 		Dim tmpValue, portstr, configstr As String
 		Dim tt(5) As String
-		Dim i, j, k As Integer
+		Dim i As Integer
 
 		tmpValue = Nothing
 		filename = VB6.GetPath() & "\WelriNex.ini"
@@ -1289,14 +1288,14 @@ RESCAN:
 				' Fields are stored from tt(1), and only five are read: country, new-version flag,
 				' MBPort, COM port and file directory.
 				i = 1
-				While CBool(readstr <> "") And CBool(i <= 5) 'only parse the first items.
-					tt.SetValue(readstr, i)
+				While readstr <> "" And i <= 5 'only parse the first items.
+					tt(i) = readstr
 					i = i + 1
 					readstr = StrTok("", ",")
 				End While
 			End If
 			' A missing file leaves tt empty, and every field then falls back to its default.
-			If CBool(tt(1) <> "") Then
+			If tt(1) <> "" Then
 				CountryID = CShort(Val(tt(1)))
 			Else
 				Select Case My.Application.Culture.TwoLetterISOLanguageName.ToLower
@@ -1314,7 +1313,6 @@ RESCAN:
 						CountryID = 1
 				End Select
 			End If
-			jk = CShort(Val(tt(1)))
 			' Country 24 uses 18000. Countries above 3 use CountryID * 1000, so 8 gives 8000.
 			If CountryID = 24 Then
 				offset = 18000

@@ -720,7 +720,7 @@ Partial Friend Class frmTerminal
 
                 halfByte = line.Substring(i, 2)
                 value = Convert.ToByte(halfByte, 16)
-                bytes.SetValue(value, i \ 2)
+                bytes(i \ 2) = value
             Next
 
             If CheckLineChecksum(bytes) = False Then

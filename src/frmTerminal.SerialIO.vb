@@ -1,6 +1,5 @@
 #Region " Imports "
 
-Imports System.Globalization
 Imports System.Threading
 Imports System.Text
 Imports System.Diagnostics
@@ -413,9 +412,6 @@ VS_ERROR:
     End Sub
 
     Private Sub Timer2_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer2.Tick
-        If mnuMBDisconnect.Enabled = False And
-        mnuMimicDisconnect.Enabled = False Then
-        End If
         Timer2.Enabled = False
     End Sub
 
@@ -494,13 +490,9 @@ VS_ERROR:
     ''' returns False at once when Echo is set.
     ''' </summary>
     Private Function SendChar(ByVal chstr As String) As Boolean
-        Dim ANSICode As Integer
         Dim PortIndex As Short
         Dim lstimer As Boolean
 
-        ANSICode = CultureInfo.CurrentCulture.TextInfo.ANSICodePage
-        ' This is actually the ANSI code page for the userls
-        ' native language and country/region.
         If Echo Then Exit Function
         SendChar = False
         'send a charater to the Hub port only.
