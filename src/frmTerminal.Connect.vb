@@ -586,12 +586,6 @@ Partial Friend Class frmTerminal
                 frmWait.DefInstance.Close()
                 Exit Sub
             End If
-            Dim tmpPort As Short
-            Dim I As Short
-            tmpPort = 0
-            For I = 0 To 3
-                If ValidPort(I) Then tmpPort = tmpPort + 1
-            Next
             If MBOk Then
                 VerStr = ""
                 V803 = False
